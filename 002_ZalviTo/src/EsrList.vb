@@ -326,7 +326,7 @@ Public Class EsrList
         newRrsRow.RRS_HZ_IdRef = CurrentEsr.ID
         newRrsRow.RRS_Description = ""
         CurrentDoc.WorkingDataSet.ReductionRiskSolutions.AddReductionRiskSolutionsRow(newRrsRow)
-        Dim DlgRes As DialogResult = RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.LINK_TO_RES, CurrentDoc, newRrsRow)
+        Dim DlgRes As DialogResult = RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.RrsToEsr, CurrentDoc, newRrsRow)
         If DlgRes = Windows.Forms.DialogResult.OK Then
             newRrsRow.SetRRS_HZ_IdRefNull()
             Call LinkRrsToResIfNecessary(newRrsRow.RRS_Id, CurrentEsr.ID)
@@ -375,7 +375,7 @@ Public Class EsrList
                 ' Set only for the duration of the dialog. It is cleared below whatever the dialog
                 ' result.
                 rSelRow.RRS_HZ_IdRef = CurrentEsr.ID
-                Dim DlgRes As DialogResult = RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.LINK_TO_RES, CurrentDoc, rSelRow)
+                Dim DlgRes As DialogResult = RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.RrsToEsr, CurrentDoc, rSelRow)
                 If DlgRes = Windows.Forms.DialogResult.OK Then
                     dgvElencoRRS.Refresh()
                     StatoRES_ImpostaValore()
@@ -450,7 +450,7 @@ Public Class EsrList
         newCpmRow.CPM_HZ_IdRef = CurrentEsr.ID
         newCpmRow.CPM_Description = ""
         CurrentDoc.WorkingDataSet.ComplementaryProtectiveMeasures.AddComplementaryProtectiveMeasuresRow(newCpmRow)
-        Dim DlgRes As DialogResult = CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.LINK_TO_RES, CurrentDoc, newCpmRow)
+        Dim DlgRes As DialogResult = CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.CpmToEsr, CurrentDoc, newCpmRow)
         If DlgRes = Windows.Forms.DialogResult.OK Then
             newCpmRow.SetCPM_HZ_IdRefNull()
             Call LinkCpmToEsrIfNecessary(newCpmRow.CPM_Id, CurrentEsr.ID)
@@ -497,7 +497,7 @@ Public Class EsrList
                 ' Set only for the duration of the dialog. It is cleared below whatever the dialog
                 ' result.
                 cpmSelRow.CPM_HZ_IdRef = CurrentEsr.ID
-                Dim DlgRes As DialogResult = CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.LINK_TO_RES, CurrentDoc, cpmSelRow)
+                Dim DlgRes As DialogResult = CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.CpmToEsr, CurrentDoc, cpmSelRow)
                 If DlgRes = Windows.Forms.DialogResult.OK Then
                     dgvElencoCPM.Refresh()
                     StatoRES_ImpostaValore()
@@ -548,7 +548,7 @@ Public Class EsrList
     Private Sub btnCPMRemove_Click(sender As Object, e As EventArgs) Handles btnCPMRemove.Click
         If dgvElencoCPM.SelectedCells.Count > 0 Then
             Dim rowIndex As Integer = dgvElencoCPM.SelectedCells(0).RowIndex
-            Dim rrsId As Integer = DirectCast(dgvElencoCPM.Item(RRSIdRef.Index, rowIndex).Value, Integer)
+            Dim rrsId As Integer = DirectCast(dgvElencoCPM.Item(CPMIdRef.Index, rowIndex).Value, Integer)
             Me.CurrentDoc.CheckAndRemoveCPM(rrsId)
             StatoRES_ImpostaValore()
         End If

@@ -397,7 +397,7 @@ Public Class HazardEvaluation
     Handles btnCPMRemove.Click
     If dgvElencoCPM.SelectedCells.Count > 0 Then
       Dim rowIndex As Integer = dgvElencoCPM.SelectedCells.Item(0).RowIndex
-      Dim rrsId As Integer = DirectCast(dgvElencoCPM.Item(RRSIdRef.Index, rowIndex).Value, Integer)
+      Dim rrsId As Integer = DirectCast(dgvElencoCPM.Item(CPMIdRef.Index, rowIndex).Value, Integer)
       CurrentDoc.CheckAndRemoveCPM(rrsId)
       RaiseEvent Hazard_RRS_CPM_RR_ListChanged(Me)
     End If
@@ -506,6 +506,7 @@ Public Class HazardEvaluation
         .HZ_RemBeforeValue = remRow.REM_EstimationValue
         .HZ_RemBeforeDescription = remRow.REM_Description
       End With
+      RaiseEvent HazardRiskEvaluationValuesChanged(Me)
       ' The new before REM_Id is passed to the after controller with CheckType.UpperValue. The
       ' after handler makes the mirror call with LowerValue.
       RiskAfterController.CheckRemRowValues(remRow.REM_Id, RiskEstimatorController.CheckType.UpperValue)
@@ -523,6 +524,7 @@ Public Class HazardEvaluation
         .HZ_RemAfterValue = remRow.REM_EstimationValue
         .HZ_RemAfterDescription = remRow.REM_Description
       End With
+      RaiseEvent HazardRiskEvaluationValuesChanged(Me)
       RiskBeforeController.CheckRemRowValues(remRow.REM_Id, RiskEstimatorController.CheckType.LowerValue)
     End If
   End Sub

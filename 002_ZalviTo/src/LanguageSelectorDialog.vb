@@ -12,6 +12,7 @@ Public Class LanguageSelectorDialog
 
     Public Sub New()
         Me.InitializeComponent()
+        AppLocalization.FillLanguageSelectionComboBox(Me.cmbLanguage)
     End Sub
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click

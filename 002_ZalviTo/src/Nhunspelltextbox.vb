@@ -175,7 +175,7 @@ Public Class NHunspellTextBox
                     If Not IsNothing(TR) Then
                         Dim Meanings As New List(Of String)
                         For Each meaning In TR.Meanings
-                            For Each str In meaning.Synonyms
+                            For Each str As String In meaning.Synonyms
                                 myContextMenu.Items.Add(str).ForeColor = _ContextMenu_Sinonimi_ForeColor
                             Next
                         Next
@@ -183,7 +183,7 @@ Public Class NHunspellTextBox
                 End If
             Else
                 'lista suggerimenti
-                For Each str In _Correttore.Hunspell.Suggest(_CurrentRichTextWord.Text)
+                For Each str As String In _Correttore.Hunspell.Suggest(_CurrentRichTextWord.Text)
                     myContextMenu.Items.Add(str).ForeColor = _ContextMenu_Suggerimenti_ForeColor
                 Next
             End If

@@ -337,7 +337,7 @@ Public Class NormSrList
         rrsRow.RRS_Description = ""
         CurrentDoc.WorkingDataSet.ReductionRiskSolutions.AddReductionRiskSolutionsRow(rrsRow)
 
-        If RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.LinkToSR, CurrentDoc, rrsRow) = Windows.Forms.DialogResult.OK Then
+        If RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.RrsToSr, CurrentDoc, rrsRow) = Windows.Forms.DialogResult.OK Then
             rrsRow.SetRRS_HZ_IdRefNull()
 
             Dim rrsRow_SR As DocumentModel.RRS_SRRow = CurrentDoc.WorkingDataSet.RRS_SR.NewRRS_SRRow
@@ -371,7 +371,7 @@ Public Class NormSrList
                 ' Set only for the duration of the dialog and cleared afterwards whatever the
                 ' result.
                 rrsRow.RRS_HZ_IdRef = _currentSr.UID
-                If RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.LinkToSR, CurrentDoc, rrsRow) = Windows.Forms.DialogResult.OK Then
+                If RRS_Editor.OpenDialog(RRS_Editor.RrsLinkMode.RrsToSr, CurrentDoc, rrsRow) = Windows.Forms.DialogResult.OK Then
                     dgvElencoRRS.Refresh()
                     StatoSr_ImpostaValore()
                     RefreshLayout()
@@ -439,7 +439,7 @@ Public Class NormSrList
         cpmRow.CPM_Description = ""
         CurrentDoc.WorkingDataSet.ComplementaryProtectiveMeasures.AddComplementaryProtectiveMeasuresRow(cpmRow)
 
-        If CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.LinkToSR, CurrentDoc, cpmRow) = Windows.Forms.DialogResult.OK Then
+        If CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.CpmToSr, CurrentDoc, cpmRow) = Windows.Forms.DialogResult.OK Then
             cpmRow.SetCPM_HZ_IdRefNull()
 
             Dim cpmRow_SR As DocumentModel.CPM_SRRow = CurrentDoc.WorkingDataSet.CPM_SR.NewCPM_SRRow
@@ -471,7 +471,7 @@ Public Class NormSrList
                 ' Set only for the duration of the dialog and cleared afterwards whatever the
                 ' result.
                 cpmRow.CPM_HZ_IdRef = _currentSr.UID
-                If CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.LinkToSR, CurrentDoc, cpmRow) = Windows.Forms.DialogResult.OK Then
+                If CPM_Editor.OpenDialog(CPM_Editor.CpmLinkMode.CpmToSr, CurrentDoc, cpmRow) = Windows.Forms.DialogResult.OK Then
                     dgvElencoCPM.Refresh()
                     StatoSr_ImpostaValore()
                     RefreshLayout()

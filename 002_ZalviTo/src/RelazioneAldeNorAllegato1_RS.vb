@@ -403,14 +403,14 @@ Public Class RelazioneAldeNorAllegato1_RS
         Try
             listaParam.Add(New ReportParameter("HIDE_ESR_Desctiption", Not _Doc.ShowEsrDescription))
             listaParam.Add(New ReportParameter("HIDE_Colors", Not _Doc.PrintBackgroundColors))
-            listaParam.Add(New ReportParameter("A1b_HeaderText", _Doc.A1b_HeaderText))
-            listaParam.Add(New ReportParameter("A1b_HeaderAlign", _Doc.A1b_HeaderAlign))
-            listaParam.Add(New ReportParameter("A1b_HeaderBold", _Doc.A1b_HeaderBold))
-            listaParam.Add(New ReportParameter("A1b_Title", _Doc.A1b_Title))
+            listaParam.Add(New ReportParameter("A1b_HeaderText", _Doc("A1b_HeaderText")))
+            listaParam.Add(New ReportParameter("A1b_HeaderAlign", _Doc("A1b_HeaderAlign")))
+            listaParam.Add(New ReportParameter("A1b_HeaderBold", _Doc("A1b_HeaderBold")))
+            listaParam.Add(New ReportParameter("A1b_Title", _Doc("A1b_Title")))
             listaParam.Add(New ReportParameter("A1b_Norm", _hsn.HsID & vbNewLine & _hsn.Title))
             ' The footer text and HsID are joined with no separator.
-            listaParam.Add(New ReportParameter("A1b_FooterText", _Doc.A1b_FooterText & _hsn.HsID))
-            listaParam.Add(New ReportParameter("A1b_FooterShowPages", _Doc.A1b_FooterShowPages))
+            listaParam.Add(New ReportParameter("A1b_FooterText", _Doc("A1b_FooterText") & _hsn.HsID))
+            listaParam.Add(New ReportParameter("A1b_FooterShowPages", _Doc("A1b_FooterShowPages")))
             ' Always "False" here.
             listaParam.Add(New ReportParameter("DEMO", "False"))
 

@@ -112,10 +112,10 @@ Public Class Vm3_Document
     '-------------------------------------------------------------------------------------------------
 
     Public Function IsEmptyDocumentTitle(codice As String) As Boolean
-        Return String.IsNullOrEmpty(DocumentTitle(codice))
+        Return String.IsNullOrEmpty(Item(codice))
     End Function
 
-    Default Public Property DocumentTitle(codice As String) As String
+    Default Public Property Item(codice As String) As String
         Get
             Dim rowTitle = WorkingDataSet.DocumentTitles.FindByDT_Ref(codice)
             If IsNothing(rowTitle) Then
@@ -226,7 +226,7 @@ Public Class Vm3_Document
         CreateNoImageIfNotExist()
         Try
             LoadCeDirectives(opt.Language)
-            If opt.NormaEuropea = Vm3_DocOptions.EN_Ver.en_iso_2011 Then
+            If opt.NormaEuropea = Vm3_DocOptions.EN_Ver.en_14121 Then
                 ReadEmbeddedXml(String.Format("{0}_{1}.xml", opt.NormaEuropea.ToString, opt.Language))
             Else
                 Try

@@ -1,0 +1,36 @@
+Imports ZalviTo.NHunspellControls
+
+Public Class SpellCheckerTests
+    <Fact>
+    Public Sub MarksMisspeltItalianAndGivesEnglishSynonyms()
+        Dim checker = CorrettoreOrtografico.GetInstance()
+        Dim changes As Integer = 0
+        AddHandler checker.ModificaAttivazione, Sub() changes += 1
+        checker.LangFilesPath = ZalviTo.AppFolders.AppLang
+        checker.Lang = LANG.it
+        checker.SetCorrezioneAbilitata(True)
+        Assert.True(checker.CorrezioneAbilitata)
+        Assert.Equal(1, changes)
+        Assert.True(checker.Hunspell.Spell("sicurezza"))
+        Assert.False(checker.Hunspell.Spell("sicurrezza"))
+        Assert.Contains("sicurezza", checker.Hunspell.Suggest("sicurrezza"))
+
+        checker.Lang = LANG.en
+        checker.SetConsiglioSinonimiAbilitato(True)
+        Assert.True(checker.ConsiglioSinonimiAbilitato)
+        Dim result = checker.Thes.Lookup("machine", checker.Hunspell)
+        Assert.Contains(result.Meanings, Function(m) m.Synonyms.Contains("automobile"))
+        checker.SetCorrezioneAbilitata(False)
+        Assert.False(checker.ConsiglioSinonimiAbilitato)
+    End Sub
+
+    <Fact>
+    Public Sub RefusesWhenTheDictionaryIsMissing()
+        Dim checker = CorrettoreOrtografico.GetInstance()
+        checker.SetCorrezioneAbilitata(False)
+        checker.LangFilesPath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")) & "\"
+        checker.Lang = LANG.None
+        checker.SetCorrezioneAbilitata(True)
+        Assert.False(checker.CorrezioneAbilitata)
+    End Sub
+End Class
