@@ -12,7 +12,7 @@ Namespace Infralution.Localization
         Public Property ManagedControl As Control
 
         Public Sub New(container As ComponentModel.IContainer)
-            container?.Add(Me)
+            container.Add(Me)
             _live.Add(Me)
         End Sub
 

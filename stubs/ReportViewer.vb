@@ -80,7 +80,8 @@ Namespace Microsoft.Reporting.WinForms
                 out.AppendLine(p.Key & " = " & p.Value)
             Next
             Dim shown As New HashSet(Of String)
-            For Each source In sources.Where(Function(s) shown.Add(s.Name))
+            For Each source In sources
+                If Not shown.Add(source.Name) Then Continue For
                 Dim columns = ListBindingHelper.GetListItemProperties(source.Value).Cast(Of ComponentModel.PropertyDescriptor)().ToList()
                 out.AppendLine().AppendLine("[" & source.Name & "]")
                 out.AppendLine(String.Join(vbTab, columns.Select(Function(c) c.Name)))
