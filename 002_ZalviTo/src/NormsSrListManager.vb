@@ -85,9 +85,9 @@ Public Class NormsSrListManager
         Try
             hsn = _hsNormsCtrl.LoadVm3n(OpenFileDialog1.FileName)
         Catch fEx As FormatException
-            MessageBox.Show(MyDict.GetString("InvalidFileFormat"), MyDict.ERROR, vbOKOnly, MessageBoxIcon.Error)
+            MessageBox.Show(MyDict.GetString("InvalidFileFormat"), MyDict.ERROR, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch dfEx As DuplicateNameException
-            MessageBox.Show(MyDict.GetString("NormInUse"), MyDict.WARNING, vbOKOnly, MessageBoxIcon.Warning)
+            MessageBox.Show(MyDict.GetString("NormInUse"), MyDict.WARNING, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Catch ex As Exception
             BugsController.ShowNotification(ex)
         End Try
@@ -103,8 +103,8 @@ Public Class NormsSrListManager
 
     Private Sub tsbHsNormRemove_Click(sender As Object, e As EventArgs) Handles tsbHsNormRemove.Click
 
-        ' vbDefaultButton2 makes No the default, so pressing Enter does not remove anything.
-        Dim risp As DialogResult = MessageBox.Show(MyDict.GetString("RemoveHsNorm?"), MyDict.QUESTION, vbYesNo, MessageBoxIcon.Question, vbDefaultButton2)
+        ' Button2 makes No the default, so pressing Enter does not remove anything.
+        Dim risp As DialogResult = MessageBox.Show(MyDict.GetString("RemoveHsNorm?"), MyDict.QUESTION, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
 
         If risp <> Windows.Forms.DialogResult.Yes Then Exit Sub
 
