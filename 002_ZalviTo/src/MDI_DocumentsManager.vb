@@ -633,6 +633,26 @@ Public Class MDI_DocumentsManager
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each report of the Reports menu runs the same report button of the active document window.
+    ''' </summary>
+    Private Sub ReportMenuItem_Click(sender As Object, e As EventArgs) Handles RelazioneAldeNorToolStripMenuItem.Click,
+            DeclarationOfConformityMenuItem.Click, Annex1EHSRCompleteToolStripMenuItem.Click, Annex1EHSRShortVersionToolStripMenuItem.Click,
+            Allegato2ElencoDeiPericoliToolStripMenuItem.Click, Allegato3ElencoDelleFigureToolStripMenuItem.Click,
+            Allegato4ElencoDeiRischiResiduiToolStripMenuItem.Click, Annex5SPToolStripMenuItem.Click,
+            Annex6PPEForEachPhaseOfLifeCycleToolStripMenuItem.Click, Annex6PPEForEachTaskToolStripMenuItem.Click
+        Dim doc As DocumentEditor = TryCast(ActiveMdiChild, DocumentEditor)
+        If IsNothing(doc) Then Return
+        Dim buttons As New Dictionary(Of Object, ToolStripItem) From {
+            {RelazioneAldeNorToolStripMenuItem, doc.ReportAldenor_ToolStripButton}, {DeclarationOfConformityMenuItem, doc.ReportDkConf_ToolStripButton},
+            {Annex1EHSRCompleteToolStripMenuItem, doc.ReportA1_CompleteToolStripMenuItem}, {Annex1EHSRShortVersionToolStripMenuItem, doc.ReportA1_ShortVersionToolStripMenuItem},
+            {Allegato2ElencoDeiPericoliToolStripMenuItem, doc.ReportA2_ToolStripButton}, {Allegato3ElencoDelleFigureToolStripMenuItem, doc.ReportA3_ToolStripButton},
+            {Allegato4ElencoDeiRischiResiduiToolStripMenuItem, doc.ReportA4_ToolStripButton}, {Annex5SPToolStripMenuItem, doc.ReportA5_ToolStripButton},
+            {Annex6PPEForEachPhaseOfLifeCycleToolStripMenuItem, doc.ReportA6_PPEForEachPhaseOfLifeCycleToolStripMenuItem},
+            {Annex6PPEForEachTaskToolStripMenuItem, doc.ReportA6_PPEForEachTaskToolStripMenuItem}}
+        buttons(sender).PerformClick()
+    End Sub
+
     Private Sub HarmonizedStandardsEditorToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
         Handles HarmonizedStandardsEditorToolStripMenuItem.Click
     End Sub
