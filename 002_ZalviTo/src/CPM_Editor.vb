@@ -527,10 +527,10 @@ Public Class CPM_Editor
             Me.cmbCSClassification.Enabled = True
             Me.cmbCSType.Enabled = True
 
-            ' With no stored classification or type, the document's classification value is used
-            ' as a list position and the first type is selected.
+            ' With no stored classification or type, the document's classification is selected
+            ' and the first type.
             If Me.EditedCpmRow.IsCPM_CircuitalSolutionClassificationIdNull OrElse Me.EditedCpmRow.IsCPM_CircuitalSolutionTypeIdNull Then
-                Me.cmbCSClassification.SelectedIndex = Me.Doc.CircuitalSolutionClassificationId
+                Me.cmbCSClassification.SelectedValue = Me.Doc.CircuitalSolutionClassificationId
                 Me.cmbCSType.SelectedIndex = 0
             Else
                 Me.cmbCSClassification.SelectedValue = Me.EditedCpmRow.CPM_CircuitalSolutionClassificationId

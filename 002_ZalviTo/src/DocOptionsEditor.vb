@@ -49,9 +49,7 @@ Public Class DocOptionsEditor
 
         ckbSpellCheck.Checked = CurrentDoc.SpellCheck
         ckbThesaurus.Checked = CurrentDoc.Thesaurus
-        ' The id is used directly as the list position, so ids must match the row order of
-        ' CircuitalSolutionClassifications.
-        cmbCategoriaSicurezza.SelectedIndex = CurrentDoc.CircuitalSolutionClassificationId
+        cmbCategoriaSicurezza.SelectedValue = CurrentDoc.CircuitalSolutionClassificationId
         ckbVisualizzaRes.Checked = CurrentDoc.ShowEsrDescription
         ckbVisualuzzaHSinAllegato1.Checked = CurrentDoc.ShowHSDescription
         ckbShowRRMinAnnex1.Checked = CurrentDoc.ShowRrmInAnnex1

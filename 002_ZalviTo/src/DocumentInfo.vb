@@ -119,6 +119,14 @@ Public Class DocumentInfo
         Me.dgvDocumentChapters.Sort(Me.dgvDocumentChapters.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
     End Sub
 
+    Private Sub tbxTitle_TextChanged(sender As Object, e As EventArgs) Handles tbxTitle.TextChanged
+        CurrentDoc.Item("Title") = Me.tbxTitle.Text
+    End Sub
+
+    Private Sub tbxSubTitle_TextChanged(sender As Object, e As EventArgs) Handles tbxSubTitle.TextChanged
+        CurrentDoc.Item("SubTitle") = Me.tbxSubTitle.Text
+    End Sub
+
     Private Sub ckbQuasiMacchina_CheckedChanged(sender As Object, e As EventArgs) Handles ckbQuasiMacchina.CheckedChanged
         ' The flag is stored as "True" or "False", which is what Setup compares against.
         CurrentDoc.Item("QuasiMacchina") = Me.ckbQuasiMacchina.Checked.ToString

@@ -519,11 +519,9 @@ Public Class RRS_Editor
             cmbCSClassification.Enabled = True
             cmbCSType.Enabled = True
 
-            ' Doc.CircuitalSolutionClassificationId is used as a list position, not a CSC_Id, so
-            ' it must lie between 0 and Items.Count - 1.
             If EditedRrsRow.IsRRS_CircuitalSolutionClassificationIdNull OrElse
                 EditedRrsRow.IsRRS_CircuitalSolutionTypeIdNull Then
-                cmbCSClassification.SelectedIndex = Doc.CircuitalSolutionClassificationId
+                cmbCSClassification.SelectedValue = Doc.CircuitalSolutionClassificationId
                 cmbCSType.SelectedIndex = 0
             Else
                 ' Classification must be set before type, because its SelectedValueChanged handler

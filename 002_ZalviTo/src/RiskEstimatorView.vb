@@ -99,13 +99,10 @@ Public Class RiskEstimatorView
             StopEventsRaising = True
             ' imposto le combo box in modo che le selezioni vengano raccolte
             ' senza eventi
-            cmbSaverity.SelectedIndex = remRow.REM_SH_Ref
-            ' The stored references are applied as positions in the bound lists, not as
-            ' SH_Id/XP_Id/OH_Id/AH_Id values, so the row order of each table decides which entry
-            ' is shown.
-            cmbExposure.SelectedIndex = remRow.REM_XP_Ref
-            cmbOccurence.SelectedIndex = remRow.REM_OH_Ref
-            cmbAvoidability.SelectedIndex = remRow.REM_AH_Ref
+            cmbSaverity.SelectedValue = remRow.REM_SH_Ref
+            cmbExposure.SelectedValue = remRow.REM_XP_Ref
+            cmbOccurence.SelectedValue = remRow.REM_OH_Ref
+            cmbAvoidability.SelectedValue = remRow.REM_AH_Ref
 
             ' constante per default dei tutti i valori 
             txtRiskEstimationValue.Text = remRow.REM_EstimationValue
