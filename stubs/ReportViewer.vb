@@ -15,8 +15,7 @@ Namespace Microsoft.Reporting.WinForms
     Public Class ReportViewer
         Inherits Control
 
-        Private ReadOnly _view As New TextBox With {.Multiline = True, .ReadOnly = True, .WordWrap = False,
-            .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
+        Private ReadOnly _view As New RichTextBox With {.ReadOnly = True, .WordWrap = False, .Dock = DockStyle.Fill}
 
         Public Event RenderingComplete(sender As Object, e As RenderingCompleteEventArgs)
 

@@ -73,13 +73,14 @@ Public Class RelazioneAldeNorAllegato2_Pericoli
       ReportViewer1.LocalReport.LoadSubreportDefinition(subrpt_name, ResxUtility.GetEmbeddedFileStream(assembly_name, subrpt_name + ".rdlc"))
     Catch ex As Exception
       ' Any exception in the localized loads switches to the Italian files, registering the
-      ' subreports without a suffix. An exception here is not caught and goes to the caller.
+      ' subreports under the Italian names that the Italian main report references. An exception
+      ' here is not caught and goes to the caller.
       ReportViewer1.LocalReport.LoadReportDefinition(ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_Pericoli-it.rdlc"))
-      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ-it.rdlc"))
-      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_RRS", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_RRS-it.rdlc"))
-      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_CPM", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_CPM-it.rdlc"))
-      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_RR", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_RR-it.rdlc"))
-      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_DzEpLp", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_DzEpLp-it.rdlc"))
+      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ-it", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ-it.rdlc"))
+      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_RRS-it", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_RRS-it.rdlc"))
+      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_CPM-it", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_CPM-it.rdlc"))
+      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_RR-it", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_RR-it.rdlc"))
+      ReportViewer1.LocalReport.LoadSubreportDefinition("RelazioneAldeNorAllegato2_HZ_DzEpLp-it", ResxUtility.GetEmbeddedFileStream(assembly_name, "RelazioneAldeNorAllegato2_HZ_DzEpLp-it.rdlc"))
     End Try
 
     ' These run after either branch, so the display settings apply to the Italian fallback too.
