@@ -2157,6 +2157,10 @@ Partial Public Class DocumentModel
             End Set
         End Property
 
+        Public Function IsHSEndValidityDateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableHarmonizedStandards.HSEndValidityDateTimeColumn)
+        End Function
+
         Public Function GetCPM_HSRows() As CPM_HSRow()
             Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_HarmonizedStandards_CPM_HS")),CPM_HSRow())
         End Function

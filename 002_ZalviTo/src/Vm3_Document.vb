@@ -1017,7 +1017,7 @@ Public Class Vm3_Document
         For Each cpmhsRow In Me.WorkingDataSet.CPM_HS
             hsRow = Me.WorkingDataSet.HarmonizedStandards.FindByHSId(cpmhsRow.HS_IdRef)
             If Not (hsRow Is Nothing) Then
-                If Today.Date > hsRow.HSEndValidityDateTime Then
+                If Not hsRow.IsHSEndValidityDateTimeNull AndAlso Today.Date > hsRow.HSEndValidityDateTime Then
                     If Not output.ContainsKey(cpmhsRow.HS_IdRef) Then
                         output.Add(hsRow.HSId, hsRow.HSTitle)
                     End If
@@ -1028,7 +1028,7 @@ Public Class Vm3_Document
         For Each rrshsRow In Me.WorkingDataSet.RRS_HS
             hsRow = Me.WorkingDataSet.HarmonizedStandards.FindByHSId(rrshsRow.HS_IdRef)
             If Not (hsRow Is Nothing) Then
-                If Today.Date > hsRow.HSEndValidityDateTime Then
+                If Not hsRow.IsHSEndValidityDateTimeNull AndAlso Today.Date > hsRow.HSEndValidityDateTime Then
                     If Not output.ContainsKey(rrshsRow.HS_IdRef) Then
                         output.Add(hsRow.HSId, hsRow.HSTitle)
                     End If
