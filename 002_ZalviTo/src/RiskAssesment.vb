@@ -29,6 +29,9 @@ Public Class RiskAssesment
             DocumentModel.Dispose()
         End If
         DocumentModel = doc.WorkingDataSet
+        ' The evaluation pane is set up first: binding the grids already selects a hazard and
+        ' refreshes the pane.
+        currentHzEevaluation.Setup(CurrentDoc)
         HazardsTypesBindingSource.DataSource = doc.WorkingDataSet
         HazardsTypesBindingSource.DataMember = "HazardsTypes"
         dgvHazardTypes.DataSource = HazardsTypesBindingSource
@@ -40,7 +43,6 @@ Public Class RiskAssesment
         HazardsOriginsHazardsBindingSource.DataSource = HazardsTypesHazardsOriginsBindingSource
         HazardsOriginsHazardsBindingSource.DataMember = "HazardsOrigins_Hazards"
         dgvHazardsList.DataSource = HazardsOriginsHazardsBindingSource
-        currentHzEevaluation.Setup(CurrentDoc)
         StopUpdates = False
     End Sub
 
