@@ -140,8 +140,9 @@ Public Class DialogDocMergeProcess
 
     Private Sub InitializeCheckBoxCheckedValues()
         ' Each parent box is set before its dependents. Checking ckbHazards fires
-        ' CheckStateChanged, which reruns EnableCheckBoxes, so ckbSP, ckbRR and the link boxes are
-        ' already enabled when their Enabled state is read below.
+        ' CheckedChanged (Mono raises no CheckStateChanged for a change made in code), which reruns
+        ' EnableCheckBoxes, so ckbSP, ckbRR and the link boxes are already enabled when their
+        ' Enabled state is read below.
         ckbHazards.Checked = ckbHazards.Enabled
         ckbSP.Checked = ckbSP.Enabled
         ckbRR.Checked = ckbRR.Enabled
@@ -210,13 +211,13 @@ Public Class DialogDocMergeProcess
         Me.txtCmMer.Text = "0 (0)"
     End Sub
 
-    Private Sub ckbHazards_CheckStateChanged(sender As Object, e As EventArgs) Handles ckbHazards.CheckStateChanged
+    Private Sub ckbHazards_CheckStateChanged(sender As Object, e As EventArgs) Handles ckbHazards.CheckedChanged
         EnableCheckBoxes
     End Sub
-    Private Sub ckbDesignMeasures_CheckStateChanged(sender As Object, e As EventArgs) Handles ckbDesignMeasures.CheckStateChanged
+    Private Sub ckbDesignMeasures_CheckStateChanged(sender As Object, e As EventArgs) Handles ckbDesignMeasures.CheckedChanged
         EnableCheckBoxes
     End Sub
-    Private Sub ckbComplementaryProtectiveMeasures_CheckStateChanged(sender As Object, e As EventArgs) Handles ckbComplementaryProtectiveMeasures.CheckStateChanged
+    Private Sub ckbComplementaryProtectiveMeasures_CheckStateChanged(sender As Object, e As EventArgs) Handles ckbComplementaryProtectiveMeasures.CheckedChanged
         EnableCheckBoxes
     End Sub
 

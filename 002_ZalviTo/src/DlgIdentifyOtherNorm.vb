@@ -34,7 +34,7 @@ Public Class DlgIdentifyOtherNorm
 
     Private Function GetNormEso() As String
         If rbtEsoCen.Checked Then
-            Return "ESO"
+            Return "CEN"
         ElseIf rbtEsoCenelec.Checked Then
             Return "Cenelec"
         Else

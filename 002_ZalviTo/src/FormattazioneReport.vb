@@ -63,54 +63,55 @@ Public Class FormattazioneReport
         itemsAlign.Add(New TellerioItem("Right", MyDict.GetString("ALIGN_DX")))
 
         ' ValueMember and DisplayMember name properties of TellerioItem, so renaming "codice" or
-        ' "descrizione" there breaks every combo box here.
-        cmbRL_HeaderAlign.DataSource = itemsAlign
+        ' "descrizione" there breaks every combo box here. Each box gets its own copy of the list,
+        ' because boxes bound to one list share one selection.
+        cmbRL_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbRL_HeaderAlign.ValueMember = "codice"
         cmbRL_HeaderAlign.DisplayMember = "descrizione"
         ' Index 0 is the default alignment for any section whose document value is empty.
         cmbRL_HeaderAlign.SelectedIndex = 0
 
-        cmbA1_HeaderAlign.DataSource = itemsAlign
+        cmbA1_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA1_HeaderAlign.ValueMember = "codice"
         cmbA1_HeaderAlign.DisplayMember = "descrizione"
         cmbA1_HeaderAlign.SelectedIndex = 0
 
-        cmbS1_HeaderAlign.DataSource = itemsAlign
+        cmbS1_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbS1_HeaderAlign.ValueMember = "codice"
         cmbS1_HeaderAlign.DisplayMember = "descrizione"
         cmbS1_HeaderAlign.SelectedIndex = 0
 
-        cmbA1b_HeaderAlign.DataSource = itemsAlign
+        cmbA1b_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA1b_HeaderAlign.ValueMember = "codice"
         cmbA1b_HeaderAlign.DisplayMember = "descrizione"
         cmbA1b_HeaderAlign.SelectedIndex = 0
 
-        cmbS1b_HeaderAlign.DataSource = itemsAlign
+        cmbS1b_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbS1b_HeaderAlign.ValueMember = "codice"
         cmbS1b_HeaderAlign.DisplayMember = "descrizione"
         cmbS1b_HeaderAlign.SelectedIndex = 0
 
-        cmbA2_HeaderAlign.DataSource = itemsAlign
+        cmbA2_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA2_HeaderAlign.ValueMember = "codice"
         cmbA2_HeaderAlign.DisplayMember = "descrizione"
         cmbA2_HeaderAlign.SelectedIndex = 0
 
-        cmbA3_HeaderAlign.DataSource = itemsAlign
+        cmbA3_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA3_HeaderAlign.ValueMember = "codice"
         cmbA3_HeaderAlign.DisplayMember = "descrizione"
         cmbA3_HeaderAlign.SelectedIndex = 0
 
-        cmbA4_HeaderAlign.DataSource = itemsAlign
+        cmbA4_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA4_HeaderAlign.ValueMember = "codice"
         cmbA4_HeaderAlign.DisplayMember = "descrizione"
         cmbA4_HeaderAlign.SelectedIndex = 0
 
-        cmbA5_HeaderAlign.DataSource = itemsAlign
+        cmbA5_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA5_HeaderAlign.ValueMember = "codice"
         cmbA5_HeaderAlign.DisplayMember = "descrizione"
         cmbA5_HeaderAlign.SelectedIndex = 0
 
-        cmbA6_HeaderAlign.DataSource = itemsAlign
+        cmbA6_HeaderAlign.DataSource = itemsAlign.ToList()
         cmbA6_HeaderAlign.ValueMember = "codice"
         cmbA6_HeaderAlign.DisplayMember = "descrizione"
         cmbA6_HeaderAlign.SelectedIndex = 0

@@ -295,9 +295,8 @@ Public Class HSNormsEditorController
     End Sub
 
     Function IsEditable() As Boolean
-        ' Keys are stored as one ";"-joined string, and the current licence is searched as text
-        ' within it.
-        Return Not IsLocked() OrElse _STD.STD_LicIDS.Contains(LicenseManager.Licence.GetLicenceId)
+        ' Keys are stored as one ";"-joined string, and the current licence must be one of them.
+        Return Not IsLocked() OrElse _STD.STD_LicIDS.Split(";"c).Contains(LicenseManager.Licence.GetLicenceId)
     End Function
 
     Function GetAuthorizedKeys() As List(Of String)

@@ -99,8 +99,8 @@ Public Class HsNorm
 
     Public Function IsAuthorized() As Boolean
         ' A norm with a null or empty licence list is open to every licence. Otherwise the
-        ' current licence id must appear as a substring of STD_LicIDS.
-        Return _HsNormRow.IsSTD_LicIDSNull OrElse String.IsNullOrEmpty(_HsNormRow.STD_LicIDS) OrElse _HsNormRow.STD_LicIDS.Contains(LicenseManager.Licence.GetLicenceId)
+        ' current licence id must be one of the ";"-joined keys of STD_LicIDS.
+        Return _HsNormRow.IsSTD_LicIDSNull OrElse String.IsNullOrEmpty(_HsNormRow.STD_LicIDS) OrElse _HsNormRow.STD_LicIDS.Split(";"c).Contains(LicenseManager.Licence.GetLicenceId)
     End Function
 
     Public ReadOnly Property Status() As HsNormStatus

@@ -386,9 +386,9 @@ Public Class HsNormsEditor
         ' questa procedura inserisce un nuovo req come il fratello più giovane 
         ' a quello in clickedNode la cui posizione deve essere lasciata libera (quindi index Indicizzato da Node.Index)
         Dim index As Integer = node.Index
-        Dim parent As HsNormEditingSr = CType(node.Tag, HsNormEditingSr)
-        ' The number is built from the clicked node's own number and the count of its siblings
-        ' including itself, e.g. "5.1" among 3 siblings gives "5.1.4".
+        Dim parent As HsNormEditingSr = CType(node.Parent.Tag, HsNormEditingSr)
+        ' The number is built from the parent's number and the count of the clicked node's
+        ' siblings including itself, e.g. "5.1" among 3 siblings under "5" gives "5.4".
         Dim starterNumber As String = parent.Number & String.Format(".{0}", node.Parent.Nodes.Count + 1)
 
         If _srEditor.OpenDialog(Me, starterNumber) = Windows.Forms.DialogResult.OK Then

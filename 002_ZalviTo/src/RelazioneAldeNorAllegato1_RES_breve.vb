@@ -142,12 +142,12 @@ Public Class RelazioneAldeNorAllegato1_RES_breve
     End Sub
     Private Sub AddReportParameters()
         Dim lang As String
-        ' With no document options this defaults to "it", so the filter text and the descriptions
-        ' can be in different languages.
+        ' The filter text is in the language of the loaded definition, like the row descriptions it
+        ' is compared with.
         If IsNothing(_Vm3Doc.Vm3DocOptions) Then
             lang = "it"
         Else
-            lang = _Vm3Doc.Vm3DocOptions.Language
+            lang = _lang
         End If
 
         Dim xrpc As New List(Of Microsoft.Reporting.WinForms.ReportParameter)

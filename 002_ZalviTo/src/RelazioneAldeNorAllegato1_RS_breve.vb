@@ -113,11 +113,12 @@ Public Class RelazioneAldeNorAllegato1_RS_breve
 
     Private Sub AddReportParameters()
         Dim lng As String
-        ' Without document options, "it" is used, as in the fallback for the report definition.
+        ' The filter text is in the language of the loaded definition, like the row descriptions it
+        ' is compared with.
         If IsNothing(_Vm3Doc.Vm3DocOptions) Then
             lng = "it"
         Else
-            lng = _Vm3Doc.Vm3DocOptions.Language
+            lng = _lang
         End If
 
         Dim p1 As New List(Of ReportParameter)
