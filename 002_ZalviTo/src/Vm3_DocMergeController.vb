@@ -118,6 +118,8 @@ Public Class Vm3_DocMergeController
 
     Friend Sub MergeDocumentsAndFinalizeProcedure(opt As DocMergeOptions)
         If Not _IsProcedureInitialized Then Throw New InvalidOperationException
+        'I conteggi di una parte non importata restano a zero, non quelli dell'unione precedente
+        HzAdded = 0 : RrsAdded = 0 : CpmAdded = 0
 
         'HAZARDS (CON TUTTO IL RESTO)
         If opt.ckbHazards Then
