@@ -301,7 +301,7 @@ Public Class HSNormsEditorController
 
     Function GetAuthorizedKeys() As List(Of String)
         Dim result = New List(Of String)
-        If _STD IsNot Nothing AndAlso Not _STD.IsSTD_LicIDSNull Then
+        If _STD IsNot Nothing AndAlso IsLocked() Then
             ' Returns an empty list when no standard is loaded or no keys are set.
             result.AddRange(_STD.STD_LicIDS.Split(";"))
         End If
