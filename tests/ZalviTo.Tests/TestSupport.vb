@@ -12,16 +12,30 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' Runs the job; every modal window that opens meanwhile is handed to answer, which fills it in
-    ''' and closes it (e.g. f.DialogResult = DialogResult.Yes, or a click on its OK button).
+    ''' and closes it (e.g. f.DialogResult = DialogResult.Yes, or a click on its OK button). A window
+    ''' that the answer fails on, or leaves open for 20 s, is closed and the test fails.
     ''' </summary>
     Sub Answering(job As Action, answer As Action(Of Form))
-        Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim seen As New Dictionary(Of Form, Date)
+        For Each f As Form In Application.OpenForms
+            seen(f) = Date.MaxValue
+        Next
+        Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
-                                           seen.Add(f)
-                                           answer(f)
+                                       If Not seen.ContainsKey(f) Then
+                                           If Not f.Modal OrElse Not f.Visible Then Continue For
+                                           seen(f) = Now
+                                           Try
+                                               answer(f)
+                                           Catch ex As Exception
+                                               failure = If(failure, ex)
+                                               f.Close()
+                                           End Try
+                                       ElseIf Now - seen(f) > TimeSpan.FromSeconds(20) Then
+                                           failure = If(failure, New TimeoutException(f.Text & " was left open"))
+                                           f.Close()
                                        End If
                                    Next
                                End Sub
@@ -31,5 +45,6 @@ Friend Module TestSupport
         Finally
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 End Module
