@@ -1,6 +1,7 @@
 ' Stand-in for Infralution.Localization's CultureManager: no registry here serves that library. Setting
 ' ApplicationUICulture sets the thread's UI culture and re-applies each managed control's localized texts
-' from its own resources (ComponentResourceManager on its type); sizes and places are left alone.
+' from its own resources (ComponentResourceManager on its type), and those of each UserControl inside it
+' from the UserControl's own resources; sizes and places are left alone.
 Namespace Infralution.Localization
 
     Public Class CultureManager
@@ -51,9 +52,17 @@ Namespace Infralution.Localization
                         If header IsNot Nothing Then col.HeaderText = header
                     Next
                 End If
-                ApplyChildren(resources, c)
+                ApplyChildren(If(OwnResources(c), resources), c)
             Next
         End Sub
+
+        Private Shared Function OwnResources(c As Control) As ComponentModel.ComponentResourceManager
+            Dim t = c.GetType()
+            If TypeOf c Is UserControl AndAlso t.Assembly.GetManifestResourceNames().Contains(t.FullName & ".resources") Then
+                Return New ComponentModel.ComponentResourceManager(t)
+            End If
+            Return Nothing
+        End Function
 
         Private Sub ApplyItems(resources As ComponentModel.ComponentResourceManager, items As ToolStripItemCollection)
             For Each item As ToolStripItem In items

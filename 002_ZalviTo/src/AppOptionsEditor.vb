@@ -6,13 +6,22 @@ Public Class AppOptionsEditor
 
         Try
             InitializeComponent()
-            ' If loading fails, the error is shown and the form still opens with whatever controls
-            ' were filled.
-            TransferOptionsToControls()
         Catch ex As Exception
             BugsController.ShowNotification(ex)
         End Try
 
+    End Sub
+
+    Private Sub AppOptionsEditor_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        ' The main window reuses one dialog (its default instance), so each opening shows the saved
+        ' options. If loading fails, the error is shown and the form still opens with whatever
+        ' controls were filled.
+        If Not Visible Then Return
+        Try
+            TransferOptionsToControls()
+        Catch ex As Exception
+            BugsController.ShowNotification(ex)
+        End Try
     End Sub
 
     Private Sub TransferOptionsToControls()

@@ -33,6 +33,9 @@ Public Class CPM_Editor
         Try
             ' Chiamata richiesta da Progettazione Windows Form.
             InitializeComponent()
+            ' Under Mono bound combo boxes fill only once the form has a BindingContext, otherwise
+            ' not before it is shown: the values set before ShowDialog would be lost.
+            Me.BindingContext = New BindingContext()
 
             ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata InitializeComponent().
             Me.Size = My.Settings.RRS_CPM_Editor_Size
@@ -482,7 +485,8 @@ Public Class CPM_Editor
     Private Sub LoadInitialImageInPictureBox()
 
         If Me.ImageShortFileName <> "" Then
-            Me.PictureBox1.Image = Image.FromFile(Me.GetImgFullFileName(ImgNameType.Initial))
+            ' Read through a stream, as GDI+ alone does not map the document's "\" paths under Mono.
+            Me.PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Me.GetImgFullFileName(ImgNameType.Initial))))
         Else
             ' A blank bitmap keeps PictureBox1.Image set, which the Dispose calls on OK and on
             ' remove rely on.
@@ -833,7 +837,7 @@ Public Class CPM_Editor
         Dim IEd As New ImageSizeEditor
         If IEd.PreparaNuovaImmagine(Me, fileName) = Windows.Forms.DialogResult.OK Then
             Me.ImageShortFileName = IO.Path.GetFileName(fileName)
-            Me.PictureBox1.Image = Image.FromFile(fileName)
+            Me.PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fileName)))
             Me.AbilitaControlli()
         End If
 

@@ -127,7 +127,8 @@ Public Class DZ_Editor
          ' From here on ImageShortFileName holds the temp name. A non-empty value tells
          ' EseguiComando to copy the temp file to the saved name.
          ImageShortFileName = Path.GetFileName(tmpFullFileName)
-         Me.PictureBox1.Image = Image.FromFile(tmpFullFileName)
+         ' Read through a stream, as GDI+ alone does not map the document's "\" paths under Mono.
+         Me.PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(tmpFullFileName)))
 
          'setting controls
          AbilitaControlli()
@@ -456,7 +457,7 @@ Public Class DZ_Editor
 
    Private Sub LoadInitialImageInPictureBox()
       If Not ImageShortFileName = "" Then
-         PictureBox1.Image = Image.FromFile(GetImgFullFileName(ImgNameType.Initial))
+         PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(GetImgFullFileName(ImgNameType.Initial))))
       Else
          ' A blank 200x200 bitmap keeps PictureBox1.Image set, so the Dispose calls on close, save
          ' and remove never meet Nothing.

@@ -49,6 +49,10 @@ Public Class DocumentInfo
         btnDcDown.Enabled = dgvDocumentChapters.RowCount > 1
 
     End Sub
+    Private Sub dgvDocumentChapters_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles dgvDocumentChapters.DataBindingComplete
+        ' Under Mono the grid gets its rows only when shown, after Setup has run RefreshLayout.
+        RefreshLayout()
+    End Sub
     'dgvDocumentChapters
     Private Sub dgvDocumentChapters_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvDocumentChapters.CellMouseDoubleClick
         ' RowIndex is -1 for a header double-click, which opens nothing.

@@ -34,6 +34,9 @@ Public Class HZ_Editor
         Try
             ' This call is required by the designer.
             InitializeComponent()
+            ' Under Mono bound combo boxes fill only once the form has a BindingContext, otherwise
+            ' not before it is shown: the values set before ShowDialog would be lost.
+            Me.BindingContext = New BindingContext()
 
             ' Restored from the size saved in FormClosing.
             Me.Size = My.Settings.HZ_Editor_Size
@@ -170,6 +173,8 @@ Public Class HZ_Editor
         ' Collego controlli a dataset tipi di Hazards
         Me.DocumentModel = Doc.WorkingDataSet
         Me.HazardsTypesBindingSource.DataSource = Doc.WorkingDataSet.HazardsTypes
+        ' Set again: under Mono the designer's initialization leaves the origins source without it.
+        Me.HazardsTypesHazardsOriginsBindingSource.DataMember = "HazardsTypes_HazardsOrigins"
         Me.DangerousZoneBindingSource.DataSource = Doc.WorkingDataSet.DangerousZones
     End Sub
 

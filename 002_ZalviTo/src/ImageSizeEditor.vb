@@ -313,7 +313,10 @@ Public Class ImageSizeEditor
         ' The preview, either the crop or the whole image, is what gets saved, shrunk to at most
         ' 226 pixels wide.
         Dim BildX = ImageResizeByMaxWidth(pbxResizedImage.Image, 226)
-        BildX.Save(_CreatedImgFileName, ImageFormat.Jpeg)
+        ' Saved through a stream, as GDI+ alone does not map the document's "\" paths under Mono.
+        Using fs As FileStream = File.Create(_CreatedImgFileName)
+            BildX.Save(fs, ImageFormat.Jpeg)
+        End Using
         BildX.Dispose()
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()

@@ -47,6 +47,9 @@ Public Class RRS_Editor
     Public Sub New()
         Try
             InitializeComponent()
+            ' Under Mono bound combo boxes fill only once the form has a BindingContext, otherwise
+            ' not before it is shown: the values set before ShowDialog would be lost.
+            Me.BindingContext = New BindingContext()
 
             'Ripristino le dimensioni della window salvate all'ultima chiusura
             Me.Size = My.Settings.RRS_CPM_Editor_Size
@@ -472,7 +475,8 @@ Public Class RRS_Editor
         If ImageShortFileName <> "" Then
             ' The file stays locked while shown. It is released by the Dispose calls in OK and
             ' remove.
-            PictureBox1.Image = Drawing.Image.FromFile(GetImgFullFileName(ImgNameType.Initial))
+            ' Read through a stream, as GDI+ alone does not map the document's "\" paths under Mono.
+            PictureBox1.Image = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(GetImgFullFileName(ImgNameType.Initial))))
         Else
             ' A blank placeholder keeps Image non-null for those Dispose calls. AbilitaControlli
             ' hides the box in this case anyway.
@@ -770,7 +774,7 @@ Public Class RRS_Editor
             ' Later checks only test whether this is empty. The saved name always comes from
             ' GetImgFullFileName(Current).
             ImageShortFileName = IO.Path.GetFileName(finalImgName)
-            PictureBox1.Image = System.Drawing.Image.FromFile(finalImgName)
+            PictureBox1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(finalImgName)))
             AbilitaControlli()
         End If
     End Sub

@@ -214,7 +214,10 @@ Public Class Vm3_Document
             Dim bmp As New Bitmap(226, 10)
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.White)
-            bmp.Save(filename, Imaging.ImageFormat.Jpeg)
+            ' Saved through a stream: the file name is joined with backslashes, which GDI+ doesn't map.
+            Using fs As New FileStream(filename, FileMode.Create)
+                bmp.Save(fs, Imaging.ImageFormat.Jpeg)
+            End Using
         End If
     End Sub
 
