@@ -1,7 +1,7 @@
 ' Stand-in for Infralution.Localization's CultureManager: no registry here serves that library. Setting
 ' ApplicationUICulture sets the thread's UI culture and re-applies each managed control's localized texts
 ' from its own resources (ComponentResourceManager on its type), and those of each UserControl inside it
-' from the UserControl's own resources; sizes and places are left alone.
+' from the UserControl's own resources; sizes and places, and texts the program has set itself, are left alone.
 Namespace Infralution.Localization
 
     Public Class CultureManager
@@ -9,6 +9,7 @@ Namespace Infralution.Localization
 
         Private Shared ReadOnly _live As New List(Of CultureManager)
         Private Shared _culture As Globalization.CultureInfo
+        Private Shared _previous As Globalization.CultureInfo
 
         Public Property ManagedControl As Control
 
@@ -22,6 +23,7 @@ Namespace Infralution.Localization
                 Return If(_culture, Threading.Thread.CurrentThread.CurrentUICulture)
             End Get
             Set(value As Globalization.CultureInfo)
+                _previous = ApplicationUICulture
                 _culture = value
                 Threading.Thread.CurrentThread.CurrentUICulture = value
                 For Each manager In _live.ToArray()
@@ -75,12 +77,13 @@ Namespace Infralution.Localization
 
         Private Sub SetText(resources As ComponentModel.ComponentResourceManager, name As String, target As Object)
             Dim text = Lookup(resources, name & ".Text")
-            If text IsNot Nothing Then target.Text = text
+            If text IsNot Nothing AndAlso target.Text = Lookup(resources, name & ".Text", _previous) Then target.Text = text
         End Sub
 
-        Private Function Lookup(resources As ComponentModel.ComponentResourceManager, key As String) As String
+        Private Function Lookup(resources As ComponentModel.ComponentResourceManager, key As String,
+                                Optional culture As Globalization.CultureInfo = Nothing) As String
             If key.StartsWith(".") Then Return Nothing
-            Return TryCast(resources.GetObject(key, ApplicationUICulture), String)
+            Return TryCast(resources.GetObject(key, If(culture, ApplicationUICulture)), String)
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)

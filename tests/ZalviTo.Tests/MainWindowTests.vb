@@ -23,10 +23,13 @@ Public Class MainWindowTests
         Switch("it")
         Dim editor As DocumentEditor = Nothing
         Answering(Sub() editor = DocumentEditor.GetNew(New Vm3_DocOptions With {.Language = "it"}), Sub(f) f.DialogResult = DialogResult.No)
+        ' The window's title is the document's file name, which the main window reads back.
+        editor.Text = "Pressa.vm3"
         Dim texts = Function() {editor.TabPage0.Text, editor.currentDocInfo.Label2.Text, MyDict.GetString("AUTOSAVE-DISABLED")}
         Assert.Equal({"Informazioni documento", "Dati generali del documento", "Disabilitato"}, texts())
         Switch("en")
         Assert.Equal({"Document information", "Document general data", "Disabled"}, texts())
+        Assert.Equal("Pressa.vm3", editor.Text)
         Switch("it")
         Assert.Equal({"Informazioni documento", "Dati generali del documento", "Disabilitato"}, texts())
     End Sub
