@@ -100,7 +100,7 @@ Public Module BugsController
         Try
             System.IO.File.WriteAllText(fileName, fileContent)
         Catch ex As Exception
-            MessageBox.Show(MyDict.ERROR, MyDict.GetString("ErrorBugSaveFile"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(MyDict.GetString("ErrorBugSaveFile"), MyDict.ERROR, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub SendExTrackByEmail(title As String, body As String) Handles NotificationView.SendExTrackByEmail
@@ -109,7 +109,7 @@ Public Module BugsController
             ' trace do not cut the mailto query short.
             System.Diagnostics.Process.Start("mailto:info@softwarehouse.example?subject=" & Uri.EscapeDataString(title) & "&body=" & Uri.EscapeDataString(body))
         Catch ex As Exception
-            MessageBox.Show(MyDict.ERROR, MyDict.GetString("ErrorBugSendEmail"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(MyDict.GetString("ErrorBugSendEmail"), MyDict.ERROR, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
