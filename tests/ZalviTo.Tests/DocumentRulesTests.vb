@@ -57,14 +57,6 @@ Public Class DocumentRulesTests
         Return rrs
     End Function
 
-    Private Shared Sub Link(table As DataTable, ParamArray columnsAndValues As Object())
-        Dim row = table.NewRow()
-        For i = 0 To columnsAndValues.Length - 1 Step 2
-            row(CStr(columnsAndValues(i))) = columnsAndValues(i + 1)
-        Next
-        table.Rows.Add(row)
-    End Sub
-
     <Fact>
     Public Sub ReductionSolutionNewEditAndRemove()
         Dim hz As DocumentModel.HazardsRow = Nothing

@@ -55,14 +55,6 @@ Public Class ReportTests
     End Function
 
     ' A row set column by column: name, value, name, value...
-    Private Shared Sub Link(table As DataTable, ParamArray values() As Object)
-        Dim row = table.NewRow()
-        For i = 0 To values.Length - 1 Step 2
-            row(CStr(values(i))) = values(i + 1)
-        Next
-        table.Rows.Add(row)
-    End Sub
-
     ' A harmonised standard with one requirement met by the document's measure, linked as the standard's tab does.
     Private Shared Function AddStandard(doc As Vm3_Document) As String
         Dim ds = doc.WorkingDataSet

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shared steps of the tests: a new document composed through the program's own code, and the
-''' answer to the modal windows that a job opens.
+''' answer to the modal windows that a job opens, and a row added to a link table.
 ''' </summary>
 Friend Module TestSupport
 
@@ -9,6 +9,17 @@ Friend Module TestSupport
         Assert.True(doc.ComposeNewDocument(New ZalviTo.Vm3_DocOptions With {.Language = lang}))
         Return doc
     End Function
+
+    ''' <summary>
+    ''' Adds a row to a link table, given as column name, value, column name, value...
+    ''' </summary>
+    Sub Link(table As DataTable, ParamArray columnsAndValues As Object())
+        Dim row = table.NewRow()
+        For i = 0 To columnsAndValues.Length - 1 Step 2
+            row(CStr(columnsAndValues(i))) = columnsAndValues(i + 1)
+        Next
+        table.Rows.Add(row)
+    End Sub
 
     ''' <summary>
     ''' Runs the job; every modal window that opens meanwhile is handed to answer, which fills it in
