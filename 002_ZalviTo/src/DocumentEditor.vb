@@ -213,9 +213,25 @@ Public Class DocumentEditor
   End Sub
 
   ''' <summary>
-  ''' Empty; nothing runs when it is called.
+  ''' Writes the document's lists as the custom lists of its language, which a new document can start
+  ''' from: each file holds the tables of the standard file of its group.
   ''' </summary>
   Sub SaveCustomLists()
+    With CurrentDoc.WorkingDataSet
+      SaveCustomList("headers", .DocumentHeaders, .MachineIdentification, .ConstructorIdentification)
+      SaveCustomList("chapters", .DocumentChapters)
+      SaveCustomList("lists", .DangerousZones, .ExposedPersons, .MachineLifeCiclePhases, .Task, .DZ_TK, .EP_TK, .LP_TK)
+      SaveCustomList("checks", .RRS_CheckMethod, .CPM_CheckMethod)
+    End With
+    MessageBox.Show(MyDict.GetString("SAVE_OK"), MyDict.INFO, MessageBoxButtons.OK, MessageBoxIcon.Information)
+  End Sub
+
+  Private Sub SaveCustomList(list As String, ParamArray tables As DataTable())
+    Dim custom As New DocumentModel
+    For Each table As DataTable In tables
+      custom.Merge(table)
+    Next
+    custom.WriteXml(AppFolders.AppConfig & String.Format("doc\{0}_custom_{1}.xml", list, CurrentDoc.Vm3DocOptions.Language))
   End Sub
 
   ''' <summary>
@@ -267,6 +283,18 @@ Public Class DocumentEditor
       MessageBox.Show(MyDict.GetString("HS_CheckError"), MyDict.WARNING, MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End If
   End Sub
+
+  ''' <summary>
+  ''' The text box that has the focus in this window, looked for down the nested controls; Nothing
+  ''' when no text box has it. The Edit menu's Cut, Copy and Paste act on it.
+  ''' </summary>
+  Function FocusedTextBox() As TextBoxBase
+    Dim focused As Control = Me.ActiveControl
+    While TypeOf focused Is ContainerControl
+      focused = CType(focused, ContainerControl).ActiveControl
+    End While
+    Return TryCast(focused, TextBoxBase)
+  End Function
 
 #End Region
 

@@ -447,12 +447,15 @@ Public Class MDI_DocumentsManager
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CutToolStripMenuItem.Click
+        If (Not IsNothing(ActiveMdiChild)) Then CType(ActiveMdiChild, DocumentEditor).FocusedTextBox()?.Cut()
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CopyToolStripMenuItem.Click
+        If (Not IsNothing(ActiveMdiChild)) Then CType(ActiveMdiChild, DocumentEditor).FocusedTextBox()?.Copy()
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PasteToolStripMenuItem.Click
+        If (Not IsNothing(ActiveMdiChild)) Then CType(ActiveMdiChild, DocumentEditor).FocusedTextBox()?.Paste()
     End Sub
 
     Private Sub ToolBarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
@@ -530,6 +533,7 @@ Public Class MDI_DocumentsManager
         Try
             If (Not IsNothing(ActiveMdiChild)) Then
                 Dim DocAldeNor As DocumentEditor = CType(ActiveMdiChild, DocumentEditor)
+                DocAldeNor.SaveCustomLists()
             End If
         Catch ex As Exception
             BugsController.ShowNotification(ex)

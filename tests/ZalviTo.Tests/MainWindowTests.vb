@@ -3,7 +3,8 @@ Imports ZalviTo
 
 ''' <summary>
 ''' The main window's own jobs, driven through the code its handlers call: language switch, options
-''' dialog, recent files, About and the bug notification. Each test puts back the state it changes.
+''' dialog, recent files, About, the bug notification, custom lists and copy and paste. Each test puts
+''' back the state it changes.
 ''' </summary>
 Public Class MainWindowTests
     Implements IDisposable
@@ -13,6 +14,8 @@ Public Class MainWindowTests
     Private ReadOnly options As Byte() = If(File.Exists(optionsFile), File.ReadAllBytes(optionsFile), Nothing)
     Private ReadOnly settings As Global.ZalviTo.My.MySettings = Global.ZalviTo.My.Settings
     Private ReadOnly recent As Specialized.StringCollection = settings.RecentlyUsedFiles
+    Private ReadOnly customLists As Dictionary(Of String, Byte()) = {"headers", "chapters", "lists", "checks"}.
+        Select(Function(l) $"{AppFolders.AppConfig}doc\{l}_custom_en.xml").ToDictionary(Function(f) f, AddressOf File.ReadAllBytes)
 
     Private Shared Sub Switch(lang As String)
         CultureManager.ApplicationUICulture = New Globalization.CultureInfo(lang)
@@ -131,7 +134,53 @@ Public Class MainWindowTests
         Assert.Contains(NameOf(BugNotificationShowsTheException), details)
     End Sub
 
+    <Fact>
+    Public Sub SavedCustomListsAreTheListsOfANewCustomDocument()
+        Dim editor As DocumentEditor = Nothing, shown As String = Nothing
+        Answering(Sub() editor = DocumentEditor.GetNew(New Vm3_DocOptions With {.Language = "en"}), Sub(f) f.DialogResult = DialogResult.No)
+        Dim dm = editor.currentDocInfo.DocumentModel
+        Link(dm.DangerousZones, "DZ_Description", "Press area")
+        Link(dm.Task, "TK_Description", "Cleaning")
+        Link(dm.DZ_TK, "DZ_IdRef", dm.DangerousZones.Last().DZ_Id, "TK_IdRef", dm.Task.Last().TK_Id)
+        Link(dm.DocumentChapters, "DC_Header", "Guards", "DC_Number", 5)
+        Link(dm.CPM_CheckMethod, "CPM_CK_Description", "Stop time measurement")
+        Link(dm.DocumentHeaders, "DH_Type", "Customer", "DH_Content", "ACME")
+        Answering(AddressOf editor.SaveCustomLists,
+                  Sub(f)
+                      shown = f.Text
+                      f.Close()
+                  End Sub)
+        Assert.Equal(MyDict.INFO, shown)
+
+        Dim custom = Vm3_DocOptions.DocListType.custom, doc As New Vm3_Document
+        Assert.True(doc.ComposeNewDocument(New Vm3_DocOptions With {.Language = "en", .DocHeaders = custom, .DocChapters = custom, .DocLists = custom, .ChecksList = custom}))
+        For Each table In {"DocumentHeaders", "MachineIdentification", "DocumentChapters", "DangerousZones", "ExposedPersons", "Task", "DZ_TK", "LP_TK", "CPM_CheckMethod", "RRS_CheckMethod"}
+            Assert.True(DatasetAnalizer.DataTablesAreEqual(dm.Tables(table), doc.WorkingDataSet.Tables(table)), table)
+        Next
+        doc.FinalizeDocument()
+    End Sub
+
+    <Fact>
+    Public Sub TextCopiedFromOneTextBoxIsPastedIntoAnother()
+        Dim editor As DocumentEditor = Nothing
+        Answering(Sub() editor = DocumentEditor.GetNew(New Vm3_DocOptions), Sub(f) f.DialogResult = DialogResult.No)
+        editor.Show()
+        With editor.currentDocInfo
+            .tbxTitle.Text = "Press"
+            .tbxTitle.Focus()
+            .tbxTitle.SelectAll()
+            editor.FocusedTextBox().Copy()
+            .tbxSubTitle.Focus()
+            editor.FocusedTextBox().Paste()
+            Assert.Equal("Press", .tbxSubTitle.Text)
+        End With
+        editor.Dispose()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each custom In customLists
+            File.WriteAllBytes(custom.Key, custom.Value)
+        Next
         CultureManager.ApplicationUICulture = culture
         settings.RecentlyUsedFiles = recent
         If options Is Nothing Then File.Delete(optionsFile) Else File.WriteAllBytes(optionsFile, options)
