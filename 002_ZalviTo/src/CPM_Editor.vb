@@ -96,6 +96,7 @@ Public Class CPM_Editor
             Me.CaricaElencoVociInRsTreeView()
 
             Me.ImpostaControlli()
+            Me.EnableCircuitalSolutionOptions()
             Me.AbilitaControlli()
 
             Return Me.ShowDialog()
@@ -506,7 +507,6 @@ Public Class CPM_Editor
         Me.btnImgRemove.Enabled = (Me.ImageShortFileName <> "")
         Me.cmbTipoDiControllo.Enabled = (Me.cmbTipoDiControllo.Items.Count > 0)
         Me.ckbSoluzioneImpiantistica.Enabled = True
-        Me.EnableCircuitalSolutionOptions()
 
         Me.tabCtrlResDirettive.Enabled = True
         Me.dgvElencoNorme.Enabled = True

@@ -227,11 +227,10 @@ Public Class DC_Editor
         Dim riga As DocumentChaptersRow
 
         For Each riga In CurrentDcTable.Rows
-            ' Rows whose header equals CurrentDcRow's header are skipped. In Modifica the row's
-            ' fields are written only after this check, so it still holds its stored header and
-            ' the edited row is excluded.
+            ' Only the edited row itself is skipped. In Nuovo the new row is not in the table yet,
+            ' so every row is compared.
             If IsNothing(CurrentDcRow) _
-            OrElse CurrentDcRow.DC_Header <> riga.DC_Header Then
+            OrElse riga IsNot CurrentDcRow Then
                 ' Under Option Compare Text these comparisons ignore case, so "Intro" and "intro"
                 ' count as duplicates.
                 If tbxDcHeader.Text = riga.DC_Header Then Return True

@@ -68,6 +68,10 @@ Public Class HazardEvaluation
       dgvElencoCPM.DataSource = Nothing
       dgvElencoRR.DataSource = Nothing
       dgvElencoSP.DataSource = Nothing
+      HZ_RRS_BindingSource.DataSource = Nothing
+      HZ_CPM_BindingSource.DataSource = Nothing
+      Hazards_ResidualRisksBindingSource.DataSource = Nothing
+      Hazards_SafetyProceduresBindingSource.DataSource = Nothing
     Else
 
       HZ_RRS_BindingSource.DataSource = hzBindingSource

@@ -119,7 +119,7 @@ Public Class NormSrList
         Next
 
         Me.trvEsrList.ExpandAll()
-        Me.trvEsrList.TopNode = trvEsrList.Nodes(0)
+        If Me.trvEsrList.Nodes.Count > 0 Then Me.trvEsrList.TopNode = trvEsrList.Nodes(0)
     End Sub
 
     Private Sub AddTrvNodesRecursive(ByVal trvNodes As TreeNodeCollection, ByVal sr As HsNormSr)

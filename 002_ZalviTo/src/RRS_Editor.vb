@@ -104,7 +104,7 @@ Public Class RRS_Editor
                                          ByRef document As Vm3_Document,
                                          ByVal currentRrsRow As [Lib].DocumentModel.ReductionRiskSolutionsRow) As DialogResult
         ' Order matters: bindings first, then the trees, because ImpostaControlli reads the node
-        ' dictionaries, and AbilitaControlli last, because it reads ImageShortFileName and the
+        ' dictionaries, and the two calls after it last, because they read ImageShortFileName and the
         ' checkbox state set there. Any exception returns Abort without showing the form.
         Try
             '----- Imposto e inizializzo gli oggetti -----
@@ -123,6 +123,7 @@ Public Class RRS_Editor
 
             '----- Carica le impostazioni dello strumento -----
             ImpostaControlli()
+            EnableCircuitalSolutionOptions()
             AbilitaControlli()
 
             '----- Visualizza il dialog -----
@@ -392,7 +393,7 @@ Public Class RRS_Editor
 
 
             ' Setting Checked fires CheckedChanged, which runs EnableCircuitalSolutionOptions
-            ' before AbilitaControlli does.
+            ' before OpenDialog does.
             Me.ckbSoluzioneImpiantistica.Checked = EditedRrsRow.RRS_CircuitalSolution
 
             ' "NO-IMAGE" is the stored marker for no image. Inside the dialog, no image is
@@ -498,7 +499,6 @@ Public Class RRS_Editor
         'Abilito la scelta del tipo di controllo
         Me.cmbTipoDiControllo.Enabled = (Me.cmbTipoDiControllo.Items.Count > 0)
         Me.ckbSoluzioneImpiantistica.Enabled = True
-        EnableCircuitalSolutionOptions()
 
         'Predispongo i vari contenitori
         tabCtrlResDirettive.Enabled = True

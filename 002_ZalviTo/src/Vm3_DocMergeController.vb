@@ -667,6 +667,7 @@ Public Class Vm3_DocMergeController
 
         Dim newRrsHz As ZalviTo.Lib.DocumentModel.HZ_RRSRow
         For Each link As ZalviTo.Lib.DocumentModel.HZ_RRSRow In ImpDoc.WorkingDataSet.HZ_RRS
+            If CurDoc.WorkingDataSet.HZ_RRS.FindByHZ_IdRefRRS_IdRef(HzReference(link.HZ_IdRef), RrsReference(link.RRS_IdRef)) IsNot Nothing Then Continue For
             newRrsHz = CurDoc.WorkingDataSet.HZ_RRS.NewHZ_RRSRow
             newRrsHz.RRS_IdRef = RrsReference(link.RRS_IdRef)
             newRrsHz.HZ_IdRef = HzReference(link.HZ_IdRef)
@@ -783,6 +784,7 @@ Public Class Vm3_DocMergeController
 
         Dim newCpmHz As ZalviTo.Lib.DocumentModel.HZ_CPMRow
         For Each link As ZalviTo.Lib.DocumentModel.HZ_CPMRow In ImpDoc.WorkingDataSet.HZ_CPM
+            If CurDoc.WorkingDataSet.HZ_CPM.FindByHZ_IdRefCPM_IdRef(HzReference(link.HZ_IdRef), CpmReference(link.CPM_IdRef)) IsNot Nothing Then Continue For
             newCpmHz = CurDoc.WorkingDataSet.HZ_CPM.NewHZ_CPMRow
             newCpmHz.CPM_IdRef = CpmReference(link.CPM_IdRef)
             newCpmHz.HZ_IdRef = HzReference(link.HZ_IdRef)

@@ -191,6 +191,20 @@ Public Class DocumentEditingTests
     End Sub
 
     <Fact>
+    Public Sub ChapterWithAnExistingTitleIsRefused()
+        Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
+        Dim count = dm.DocumentChapters.Count
+        Run(Sub() info.btnDcNew.PerformClick(), Sub(f)
+                                                    Dim d = DirectCast(f, DC_Editor)
+                                                    d.tbxDcHeader.Text = dm.DocumentChapters(0).DC_Header
+                                                    d.tbxDcContent.Text = "Altro testo"
+                                                    d.OK_Button.PerformClick()
+                                                    d.Cancel_Button.PerformClick()
+                                                End Sub, Okay)
+        Assert.Equal(count, dm.DocumentChapters.Count)
+    End Sub
+
+    <Fact>
     Public Sub ChapterMovesUpAndDown()
         Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
         Dim first = dm.DocumentChapters.FindByDC_Id(1).DC_Header, second = dm.DocumentChapters.FindByDC_Id(2).DC_Header
@@ -309,6 +323,15 @@ Public Class DocumentEditingTests
         SelectRow(ra.dgvHazardTypes, 1)
         Assert.Equal(types(1).GetHazardsOriginsRows().Length, ra.dgvHazardOrigins.RowCount)
         Assert.Equal(0, ra.dgvHazardsList.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub OriginWithHazardsAfterOneWithoutShowsItsHazard()
+        Dim ra = Assessment()
+        NewHazard(ra, "Schiacciamento")
+        SelectRow(ra.dgvHazardOrigins, 1)
+        SelectRow(ra.dgvHazardOrigins, 0)
+        Assert.Equal(1, ra.dgvHazardsList.RowCount)
     End Sub
 
     <Fact>

@@ -126,6 +126,19 @@ Public Class DocumentRulesTests
     End Sub
 
     <Fact>
+    Public Sub CircuitTypeIsKeptWhenAPictureIsAdded()
+        Dim p = Pane()
+        Run(Sub() p.btnRRSNew.PerformClick(),
+            NewSolution("Riparo interbloccato", Sub(d)
+                                                    d.ckbSoluzioneImpiantistica.Checked = True
+                                                    d.cmbCSType.SelectedValue = 3
+                                                    Press(d.btnImgNew)
+                                                End Sub),
+            Crop, OpenFile)
+        Assert.Equal(3, dm.ReductionRiskSolutions.Single().RRS_CircuitalSolutionTypeId)
+    End Sub
+
+    <Fact>
     Public Sub ComplementaryMeasureNewLinkAndRemove()
         Dim ra = window.Assessment()
         Dim first = window.NewHazard(ra, "Schiacciamento"), second = window.NewHazard(ra, "Cesoiamento")

@@ -215,7 +215,7 @@ Public Class ReportTests
         Assert.Equal("Ufficio tecnico, Milano", doc("LocationFTC"))
         Assert.Equal(MyDict.GetLocString("it", "DDC_LocationAndDate"), Param(shown, "LocationAndDate"))
         Assert.Equal("", doc("LocationAndDate"))
-        Assert.Equal(doc("SubTitle"), Param(shown, "DirectiveTitle"))
+        Assert.Equal("Direttiva Macchine 2006/42/CE", Param(shown, "DirectiveTitle"))
         doc.FinalizeDocument()
     End Sub
 
@@ -445,6 +445,19 @@ Public Class ReportTests
         Assert.Single(doc.WorkingDataSet.Hazards)
         Assert.Single(doc.WorkingDataSet.ReductionRiskSolutions)
         Assert.Equal("1 (0) 1 (0) 0 (0)|" & MyDict.INFO, merged)
+        doc.FinalizeDocument()
+        Directory.Delete(Path.GetDirectoryName(file), True)
+    End Sub
+
+    <Fact>
+    Public Sub MergeOfAnEqualHazardAndMeasureKeepsTheirLink()
+        Dim other = DocWithHazard()
+        AddMeasure(other, "Cartello di pericolo", False)
+        Dim file = SavedDoc(other)
+        Dim doc = DocWithHazard()
+        Dim merged = Merge(doc, file, Sub(dlg) dlg.ckbAllRrmAsNew.Checked = False)
+        Assert.Equal(2, doc.WorkingDataSet.HZ_RRS.Count)
+        Assert.Equal("1 (0) 2 (1) 0 (0)|" & MyDict.INFO, merged)
         doc.FinalizeDocument()
         Directory.Delete(Path.GetDirectoryName(file), True)
     End Sub
