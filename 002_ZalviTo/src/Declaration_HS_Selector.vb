@@ -163,6 +163,8 @@ Public Class Declaration_HS_Selector
       ' are saved to hsIdList first, and SetTableFlags restores them in DataBindingComplete.
       GetTableFlags()
       HarmonizedStandards_BindingSource.Filter = GetDataRowFilter()
+      ' Mono raises DataBindingComplete only on the first binding, so it is run here.
+      If Type.GetType("Mono.Runtime") IsNot Nothing Then dgvHarmonizedStandards_DataBindingComplete(dgvHarmonizedStandards, Nothing)
     End If
   End Sub
 

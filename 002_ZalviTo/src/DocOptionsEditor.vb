@@ -9,6 +9,9 @@ Public Class DocOptionsEditor
 
             ' Chiamata richiesta da Progettazione Windows Form.
             InitializeComponent()
+            ' Under Mono bound combo boxes fill only once the form has a BindingContext, otherwise
+            ' not before it is shown: the category set before ShowDialog would be lost.
+            Me.BindingContext = New BindingContext()
 
         Catch ex As Exception
 

@@ -202,6 +202,8 @@ Public Class HS_Selector
             GetTableFlags()
             Bind_HS_DataSource()
             HarmonizedStandards_BindingSource.Filter = GetDataTableView()
+            ' Mono raises DataBindingComplete only on the first binding, so it is run here.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then dgvHarmonizedStandards_DataBindingComplete(dgvHarmonizedStandards, Nothing)
         End If
     End Sub
 

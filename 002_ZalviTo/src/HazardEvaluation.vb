@@ -123,6 +123,8 @@ Public Class HazardEvaluation
       Dim rrsId As Integer = DirectCast(row.Cells(RRSIdRef.Index).Value, Integer)
       ' Incomplete solutions are shown in orange, including when selected. All other rows use the
       ' control text colour.
+      ' Under Mono every row shares the row template's style, so each row gets its own first.
+      row.DefaultCellStyle = New DataGridViewCellStyle(row.DefaultCellStyle)
       If DocumentModel.ReductionRiskSolutions.FindByRRS_Id(rrsId).RRS_NotCompleted Then
         row.DefaultCellStyle.ForeColor = Color.Orange
         row.DefaultCellStyle.SelectionForeColor = Color.Orange
@@ -136,6 +138,7 @@ Public Class HazardEvaluation
   Public Sub RefreshLayoutCPM()
     For Each row As DataGridViewRow In dgvElencoCPM.Rows
       Dim cpmId As Integer = row.Cells(CPMIdRef.Index).Value
+      row.DefaultCellStyle = New DataGridViewCellStyle(row.DefaultCellStyle)
       If DocumentModel.ComplementaryProtectiveMeasures.FindByCPM_Id(cpmId).CPM_NotCompleted Then
         row.DefaultCellStyle.ForeColor = Color.Orange
         row.DefaultCellStyle.SelectionForeColor = Color.Orange

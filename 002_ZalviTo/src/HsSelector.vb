@@ -152,6 +152,8 @@ Public Class HsSelector
             ' Changing the filter rebinds the grid, and DataBindingComplete then redraws the icons
             ' and restores the cursor.
             Me.HarmonizedStandards_BindingSource.Filter = GetDataRowFilter()
+            ' Mono raises DataBindingComplete only on the first binding, so it is run here.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then dgvHarmonizedStandards_DataBindingComplete(Me.dgvHarmonizedStandards, Nothing)
         End If
 
     End Sub

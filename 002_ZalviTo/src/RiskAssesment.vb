@@ -223,6 +223,8 @@ Public Class RiskAssesment
         For Each element As DataGridViewRow In dgvHazardsList.Rows
             Dim hazardId As Integer = CType(element.Cells(HZId.Index).Value, Integer)
             Dim result As Vm3_Document.EvaluationResult = CurrentDoc.EvaluationHZ(hazardId)
+            ' Under Mono every row shares the row template's style, so each row gets its own first.
+            element.DefaultCellStyle = New DataGridViewCellStyle(element.DefaultCellStyle)
             Select Case result
                 Case Vm3_Document.EvaluationResult.Pericolo_Presente_Valutazione_OK,
                      Vm3_Document.EvaluationResult.Pericolo_Alto_Valutazione_OK,

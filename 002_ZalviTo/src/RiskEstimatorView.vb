@@ -34,6 +34,9 @@ Public Class RiskEstimatorView
     ' Costruttore
     Sub New()
         InitializeComponent()
+        ' Under Mono bound combo boxes fill only once the control has a BindingContext, otherwise
+        ' when first shown: that fill selects the first values and would store them on the hazard.
+        Me.BindingContext = New BindingContext()
         ' This leaves the view empty with events enabled.
         Me.Clean()
     End Sub

@@ -381,4 +381,30 @@ Public Class DocumentEditingTests
         Assert.Equal(MyDict.GetString("StatusToolTip_" & (CInt(doc.EvaluationHZ(hz)) + 1)), Tip(ra, 0))
         Assert.NotEqual(MyDict.GetString("StatusToolTip_5"), Tip(ra, 0))
     End Sub
+
+    ''' <summary>
+    ''' As on reopening a document: the tab is set up before its window is first shown.
+    ''' </summary>
+    <Fact>
+    Public Sub StoredEstimateIsKeptWhenTheTabIsFirstShown()
+        Dim hz = NewHazard(Assessment(), "Schiacciamento")
+        hz.HZ_RemBeforeID = 8
+        Using reopened As New Form
+            Dim ra As New RiskAssesment With {.Dock = DockStyle.Fill}
+            reopened.Controls.Add(ra)
+            ra.Setup(doc)
+            reopened.Show()
+            ra.RefreshLayout()
+            Application.DoEvents()
+            Assert.Equal(1, ra.currentHzEevaluation.RiskEstimationBefore.cmbSaverity.SelectedValue)
+        End Using
+        Assert.Equal({8, 0}, {hz.HZ_RemBeforeID, hz.HZ_RemAfterID})
+    End Sub
+
+    <Fact>
+    Public Sub DocumentOptionsShowAndKeepTheSafetyCategory()
+        doc.CircuitalSolutionClassificationId = 1
+        Answering(Sub() Call New DocOptionsEditor().OpenDialog(doc), Sub(f) CType(f, DocOptionsEditor).OK_Button.PerformClick())
+        Assert.Equal(1, doc.CircuitalSolutionClassificationId)
+    End Sub
 End Class

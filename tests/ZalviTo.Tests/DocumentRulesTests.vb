@@ -301,6 +301,20 @@ Public Class DocumentRulesTests
     End Sub
 
     <Fact>
+    Public Sub EachHazardAndMeasureRowHasItsOwnColour()
+        Dim ra = window.Assessment()
+        Dim first = window.NewHazard(ra, "Schiacciamento")
+        window.NewHazard(ra, "Cesoiamento")
+        Solution(True, first)
+        Solution(False, first)
+        SelectRow(ra.dgvHazardsList, 1)
+        SelectRow(ra.dgvHazardsList, 0)
+        Dim colours = Function(g As DataGridView) g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.DefaultCellStyle.ForeColor)
+        Assert.Equal({Drawing.Color.Red, Drawing.SystemColors.ControlText}, colours(ra.dgvHazardsList))
+        Assert.Equal({Drawing.Color.Orange, Drawing.SystemColors.ControlText}, colours(ra.currentHzEevaluation.dgvElencoRRS))
+    End Sub
+
+    <Fact>
     Public Sub RequirementStatusComesFromItsMeasuresAndComment()
         Dim esr = doc.CeDirController.DirettivaMacchine.Status.Parts(0).GetEsr(8)
         Dim computed = Function()

@@ -376,6 +376,28 @@ Public Class StandardsTests
     End Sub
 
     <Fact>
+    Public Sub DeclarationSelectionKeepsItsTicksThroughASearch()
+        Dim doc = NewDocument("en")
+        Dim chosen As New List(Of String) From {"EN ISO 12100:2010"}
+        Dim sel As New Declaration_HS_Selector
+        ' The search runs 300 ms after the last keystroke.
+        Dim search = Sub(text As String)
+                         sel.tbxSearch.Text = text
+                         Dim until = Now.AddSeconds(1)
+                         While Now < until : Application.DoEvents() : End While
+                     End Sub
+        Answering(Sub() sel.OpenDialog(doc, chosen),
+                  Sub(f)
+                      search("13850")
+                      sel.dgvHarmonizedStandards.Rows(0).Cells(sel.HS_Selected.Index).Value = True
+                      search("")
+                      sel.OK_Button.PerformClick()
+                  End Sub)
+        Assert.Equal({"EN ISO 12100:2010", "EN ISO 13850:2015"}, chosen)
+        doc.FinalizeDocument()
+    End Sub
+
+    <Fact>
     Public Sub RequirementStatusFollowsItsLinks()
         Dim doc = NewDocument("en")
         Dim dm = doc.WorkingDataSet
