@@ -141,3 +141,43 @@ Public Module BugsController
 #End Region
 
 End Module
+
+''' <summary>
+''' Mono's DataGridView ends the program when the user adds a row to a bound list from its new row:
+''' its OnUserAddedRow removes that row while it is current, and the added row never reaches the
+''' table. Under Mono a grid of a document table therefore starts the row itself when the new row is
+''' entered, unannounced and with AllowNew off, so that the grid takes it for an ordinary row; the
+''' row is added to the table when a cell edit or the row ends, or dropped if it was left empty. The
+''' binding is never moved onto the started row, so that nothing else ends it.
+''' </summary>
+Module BoundGridNewRow
+    Sub RowEnter(sender As Object, e As DataGridViewCellEventArgs)
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        Dim source As BindingSource = grid.DataSource
+        If e.RowIndex = source.Count AndAlso source.AllowNew AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            source.RaiseListChangedEvents = False
+            source.AllowNew = False
+            ' Entering the new row may have moved the binding, and with it the grid, to the last row.
+            If grid.CurrentCellAddress.Y <> e.RowIndex Then grid.CurrentCell = grid(e.ColumnIndex, e.RowIndex)
+            CType(source.List, DataView).AddNew()
+        End If
+    End Sub
+
+    Sub RowLeave(sender As Object, e As DataGridViewCellEventArgs)
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        Dim source As BindingSource = grid.DataSource
+        If Not source.AllowNew AndAlso e.RowIndex = source.Count - 1 AndAlso CType(source(e.RowIndex), DataRowView).IsNew Then
+            Dim row As DataRowView = source(e.RowIndex)
+            If row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then row.CancelEdit() Else row.EndEdit()
+            ' Once the current event is over the grid rebuilds its rows, and then its new row.
+            grid.BeginInvoke(New Action(Sub()
+                                            Dim cell As Point = grid.CurrentCellAddress
+                                            grid.AllowUserToAddRows = False
+                                            source.RaiseListChangedEvents = True
+                                            source.AllowNew = True
+                                            grid.AllowUserToAddRows = True
+                                            If cell.X >= 0 Then grid.CurrentCell = grid(cell.X, cell.Y)
+                                        End Sub))
+        End If
+    End Sub
+End Module

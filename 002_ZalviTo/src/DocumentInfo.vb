@@ -148,6 +148,13 @@ Public Class DocumentInfo
             End If
         End If
     End Sub
+    Private Sub dgvMIdentification_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDocumentHeaders.RowEnter, dgvConstructorIdentification.RowEnter, dgvMachineIdentification.RowEnter
+        BoundGridNewRow.RowEnter(sender, e)
+    End Sub
+    Private Sub dgvMIdentification_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDocumentHeaders.RowLeave, dgvConstructorIdentification.RowLeave, dgvMachineIdentification.RowLeave,
+                                                                                      dgvDocumentHeaders.CellEndEdit, dgvConstructorIdentification.CellEndEdit, dgvMachineIdentification.CellEndEdit
+        BoundGridNewRow.RowLeave(sender, e)
+    End Sub
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
         ' This only applies while a cell is in edit mode. Returning True marks the key as handled.
         If TypeOf Me.ActiveControl Is DataGridViewTextBoxEditingControl Then

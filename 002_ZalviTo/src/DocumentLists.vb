@@ -255,6 +255,27 @@ Public Class DocumentLists
         End If
     End Sub
 
+    Private Sub dgvChecks_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDesignMeasuresChecks.RowEnter, dgvComplementaryMeasuresChecks.RowEnter
+        BoundGridNewRow.RowEnter(sender, e)
+    End Sub
+
+    Private Sub dgvChecks_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDesignMeasuresChecks.RowLeave, dgvComplementaryMeasuresChecks.RowLeave,
+                                                                                           dgvDesignMeasuresChecks.CellEndEdit, dgvComplementaryMeasuresChecks.CellEndEdit
+        BoundGridNewRow.RowLeave(sender, e)
+    End Sub
+
+    Private Sub dgvChecks_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvDesignMeasuresChecks.KeyDown, dgvComplementaryMeasuresChecks.KeyDown
+        ' Mono deletes the selected row on the Delete key without raising UserDeletingRow, so the
+        ' refusal runs here; a refused row is deselected, and the deletion passes it by.
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        If e.KeyCode = Keys.Delete AndAlso grid.SelectedRows.Count = 1 Then
+            Dim args As New DataGridViewRowCancelEventArgs(grid.SelectedRows(0))
+            If grid Is dgvDesignMeasuresChecks Then dgvDesignMeasuresChecks_UserDeletingRow(grid, args) Else dgvComplementaryMeasuresChecks_UserDeletingRow(grid, args)
+            args.Row.Selected = Not args.Cancel
+            e.Handled = args.Cancel
+        End If
+    End Sub
+
     ''' <summary>
     ''' Hides the id columns, which are only needed to read keys. Edit and Remove buttons are
     ''' enabled only while their grid has rows.

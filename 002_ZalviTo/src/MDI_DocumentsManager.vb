@@ -376,7 +376,8 @@ Public Class MDI_DocumentsManager
                     ActiveMdiChild.Text = selectedFile
                     ' Deactivating and reactivating the same child forces an activation change, so
                     ' anything that follows the active child picks up the new title.
-                    ActivateMdiChild(Nothing)
+                    ' Mono cannot activate Nothing; its ActivateMdiChild raises the change by itself.
+                    If Type.GetType("Mono.Runtime") Is Nothing Then ActivateMdiChild(Nothing)
                     ActivateMdiChild(activeDoc)
                 End If
             End If
@@ -435,15 +436,16 @@ Public Class MDI_DocumentsManager
         Dim FormToClose As Form
         Try
             ' MdiChildren returns an array snapshot, so closing children does not disturb the
-            ' loop. Application.Exit runs even if a close throws, and it raises FormClosing, which
-            ' stores the window settings.
+            ' loop. Application.Exit raises FormClosing, which stores the window settings.
             For Each FormToClose In MdiChildren
                 FormToClose.Close()
             Next
         Catch ex As Exception
             BugsController.ShowNotification(ex)
         End Try
-        Application.Exit()
+        ' It runs only once every child has closed: Mono's Application.Exit does not ask a child
+        ' kept open by Cancel again, and would end the program, losing its changes.
+        If MdiChildren.Length = 0 Then Application.Exit()
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CutToolStripMenuItem.Click

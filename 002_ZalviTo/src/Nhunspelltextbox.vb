@@ -154,7 +154,8 @@ Public Class NHunspellTextBox
         'menu contestuale - funzioni generiche
         myContextMenu.Items.Add(MyDict.GetString("_COPY")).Enabled = (ThisRichTextBox.SelectedText.Length > 0)
         ' Paste is enabled only when the clipboard holds text.
-        myContextMenu.Items.Add(MyDict.GetString("_PASTE")).Enabled = Clipboard.GetDataObject().GetDataPresent(DataFormats.Text)
+        ' Asked by ContainsText, as under Mono an empty clipboard has no data object to ask.
+        myContextMenu.Items.Add(MyDict.GetString("_PASTE")).Enabled = Clipboard.ContainsText()
         ' The menu opens at the screen position of the word's first character.
         Dim pos As Point = ThisRichTextBox.GetPositionFromCharIndex(_CurrentRichTextWord.StartPos)
         pos = ThisRichTextBox.PointToScreen(pos)

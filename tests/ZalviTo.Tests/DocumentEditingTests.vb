@@ -172,6 +172,19 @@ Public Class DocumentEditingTests
     End Sub
 
     <Fact>
+    Public Sub HeaderGridTakesATypedNewRow()
+        Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
+        Dim g = info.dgvMachineIdentification
+        g.CurrentCell = g.Rows(g.RowCount - 1).Cells(info.MIContent.Index)
+        g.BeginEdit(True)
+        g.EditingControl.Text = "Pressa piegatrice"
+        g.EndEdit()
+        Application.DoEvents()
+        Assert.Equal("Pressa piegatrice", dm.MachineIdentification.Last()("MI_Content"))
+        Assert.Equal(dm.MachineIdentification.Count, g.RowCount - 1)
+    End Sub
+
+    <Fact>
     Public Sub ChapterNewEditAndDeleteRenumbers()
         Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
         Dim count = dm.DocumentChapters.Count
@@ -269,10 +282,6 @@ Public Class DocumentEditingTests
         Assert.DoesNotContain(dm.DZ_TK, Function(r) r.RowState <> DataRowState.Deleted AndAlso r.TK_IdRef = id)
     End Sub
 
-    ''' <summary>
-    ''' Mono's grid deletes on the Delete key without raising UserDeletingRow, so the event is
-    ''' raised here as the grid would.
-    ''' </summary>
     <Fact>
     Public Sub CheckMethodInUseIsNotDeleted()
         Dim lists = Shown(New DocumentLists, Sub(c) c.Setup(doc))
@@ -284,17 +293,18 @@ Public Class DocumentEditingTests
         cpm.CPM_Description = "Cartello"
         cpm.CPM_CheckMethod_Ref = "Prova funzionale"
         dm.ComplementaryProtectiveMeasures.AddComplementaryProtectiveMeasuresRow(cpm)
-        Dim cancelled As New List(Of Boolean)
+        Dim kept As New List(Of Boolean)
         For Each g In {lists.dgvDesignMeasuresChecks, lists.dgvComplementaryMeasuresChecks}
-            For Each row In {0, 1}
-                Dim e As New DataGridViewRowCancelEventArgs(g.Rows(row))
-                Dim used = (g Is lists.dgvDesignMeasuresChecks) = (row = 0)
-                Run(Sub() GetType(DataGridView).GetMethod("OnUserDeletingRow", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {e}),
+            For Each method In {"Esame visivo", "Prova funzionale"}
+                Dim rows = Function() g.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells(0).Value) = method)
+                rows().Single().Selected = True
+                Dim used = (g Is lists.dgvDesignMeasuresChecks) = (method = "Esame visivo")
+                Run(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Delete)}),
                     If(used, {Okay}, {}))
-                cancelled.Add(e.Cancel)
+                kept.Add(rows().Any())
             Next
         Next
-        Assert.Equal({True, False, False, True}, cancelled)
+        Assert.Equal({True, False, False, True}, kept)
     End Sub
 
     <Fact>

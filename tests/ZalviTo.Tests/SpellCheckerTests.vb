@@ -25,6 +25,19 @@ Public Class SpellCheckerTests
     End Sub
 
     <Fact>
+    Public Sub ContextMenuOpensOnAnEmptyClipboard()
+        Dim box As New NHunspellTextBox With {.Text = "sicurezza"}
+        Using f As New Form
+            f.Controls.Add(box)
+            f.Show()
+            Clipboard.Clear()
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box.ThisRichTextBox, {New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0)})
+            Assert.False(box.myContextMenu.Items(box.myContextMenu.Items.Count - 1).Enabled)
+            box.myContextMenu.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RefusesWhenTheDictionaryIsMissing()
         Dim checker = CorrettoreOrtografico.GetInstance()
         checker.SetCorrezioneAbilitata(False)
