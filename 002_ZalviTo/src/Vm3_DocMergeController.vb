@@ -793,11 +793,10 @@ Public Class Vm3_DocMergeController
     End Sub
 
     Private Sub ImportCPM_HSSR_links()
-        'OTTIMIZZABILE (NON USARE I DATASET FIND)
-
         If CpmAdded = 0 Then Exit Sub
         Dim newCpmESR As ZalviTo.Lib.DocumentModel.CPM_ESRRow
         For Each linkCpmeSr As ZalviTo.Lib.DocumentModel.CPM_ESRRow In ImpDoc.WorkingDataSet.CPM_ESR
+            If CurDoc.WorkingDataSet.CPM_ESR.FindByCPM_IdRefESR_IdRef(CpmReference(linkCpmeSr.CPM_IdRef), linkCpmeSr.ESR_IdRef) IsNot Nothing Then Continue For
             newCpmESR = CurDoc.WorkingDataSet.CPM_ESR.NewCPM_ESRRow
             newCpmESR.CPM_IdRef = CpmReference(linkCpmeSr.CPM_IdRef)
             newCpmESR.ESR_IdRef = linkCpmeSr.ESR_IdRef

@@ -451,13 +451,30 @@ Public Class ReportTests
 
     <Fact>
     Public Sub MergeOfAnEqualHazardAndMeasureKeepsTheirLink()
+        ' An equal complementary measure keeps its requirement link too, beside a new one.
+        Dim addCpm = Sub(d As Vm3_Document, text As String)
+                         Dim cpm = d.WorkingDataSet.ComplementaryProtectiveMeasures.NewComplementaryProtectiveMeasuresRow()
+                         cpm.CPM_Description = text
+                         cpm.CPM_ImageFileName = "NO-IMAGE"
+                         cpm.CPM_CheckMethod_Ref = d.WorkingDataSet.CPM_CheckMethod(0).CPM_CK_Description
+                         cpm.CPM_CircuitalSolutionTypeFullDescription = "-"
+                         cpm.CPM_Norms = ""
+                         cpm.CPM_NotCompleted = False
+                         cpm.CPM_CircuitalSolution = False
+                         d.WorkingDataSet.ComplementaryProtectiveMeasures.AddComplementaryProtectiveMeasuresRow(cpm)
+                         Link(d.WorkingDataSet.CPM_ESR, "CPM_IdRef", cpm.CPM_Id, "ESR_IdRef", FirstEsr(d).ID)
+                     End Sub
         Dim other = DocWithHazard()
         AddMeasure(other, "Cartello di pericolo", False)
+        addCpm(other, "Barriera")
+        addCpm(other, "Pulsante di arresto")
         Dim file = SavedDoc(other)
         Dim doc = DocWithHazard()
+        addCpm(doc, "Pulsante di arresto")
         Dim merged = Merge(doc, file, Sub(dlg) dlg.ckbAllRrmAsNew.Checked = False)
         Assert.Equal(2, doc.WorkingDataSet.HZ_RRS.Count)
-        Assert.Equal("1 (0) 2 (1) 0 (0)|" & MyDict.INFO, merged)
+        Assert.Equal(2, doc.WorkingDataSet.CPM_ESR.Count)
+        Assert.Equal("1 (0) 2 (1) 2 (1)|" & MyDict.INFO, merged)
         doc.FinalizeDocument()
         Directory.Delete(Path.GetDirectoryName(file), True)
     End Sub
