@@ -168,7 +168,14 @@ Module BoundGridNewRow
         Dim source As BindingSource = grid.DataSource
         If Not source.AllowNew AndAlso e.RowIndex = source.Count - 1 AndAlso CType(source(e.RowIndex), DataRowView).IsNew Then
             Dim row As DataRowView = source(e.RowIndex)
-            If row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then row.CancelEdit() Else row.EndEdit()
+            Try
+                If row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then row.CancelEdit() Else row.EndEdit()
+            Catch ex As DataException
+                ' A row that the table refuses (e.g. a name it already holds) is dropped with a warning,
+                ' where the grid's own path would show its data error.
+                row.CancelEdit()
+                MessageBox.Show(MyDict.GetString("ErrorDuplicatedData"), MyDict.WARNING(), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End Try
             ' Once the current event is over the grid rebuilds its rows, and then its new row.
             grid.BeginInvoke(New Action(Sub()
                                             Dim cell As Point = grid.CurrentCellAddress

@@ -185,6 +185,19 @@ Public Class DocumentEditingTests
     End Sub
 
     <Fact>
+    Public Sub CheckGridRefusesATypedDuplicate()
+        Dim lists = Shown(New DocumentLists, Sub(c) c.Setup(doc))
+        Dim g = lists.dgvDesignMeasuresChecks
+        Dim count = dm.RRS_CheckMethod.Count
+        g.CurrentCell = g.Rows(g.RowCount - 1).Cells(0)
+        g.BeginEdit(True)
+        g.EditingControl.Text = dm.RRS_CheckMethod(0).RRS_CK_Description
+        Run(Sub() g.EndEdit(), Okay)
+        Application.DoEvents()
+        Assert.Equal({count, count}, {dm.RRS_CheckMethod.Count, g.RowCount - 1})
+    End Sub
+
+    <Fact>
     Public Sub ChapterNewEditAndDeleteRenumbers()
         Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
         Dim count = dm.DocumentChapters.Count
