@@ -145,10 +145,10 @@ End Module
 ''' <summary>
 ''' Mono's DataGridView ends the program when the user adds a row to a bound list from its new row:
 ''' its OnUserAddedRow removes that row while it is current, and the added row never reaches the
-''' table. Under Mono a grid of a document table therefore starts the row itself when the new row is
-''' entered, unannounced and with AllowNew off, so that the grid takes it for an ordinary row; the
-''' row is added to the table when a cell edit or the row ends, or dropped if it was left empty. The
-''' binding is never moved onto the started row, so that nothing else ends it.
+''' table. Under Mono a grid of a document table therefore takes its new row, while it is current, for
+''' an ordinary row (AllowNew off, unannounced); the row is started when a cell edit begins, added to
+''' the table when the edit or the row ends, or dropped if it was left empty. Once the grid is on
+''' another row its new row is given back, and after an added row the grid is rebuilt.
 ''' </summary>
 Module BoundGridNewRow
     Sub RowEnter(sender As Object, e As DataGridViewCellEventArgs)
@@ -159,8 +159,22 @@ Module BoundGridNewRow
             source.AllowNew = False
             ' Entering the new row may have moved the binding, and with it the grid, to the last row.
             If grid.CurrentCellAddress.Y <> e.RowIndex Then grid.CurrentCell = grid(e.ColumnIndex, e.RowIndex)
-            CType(source.List, DataView).AddNew()
+            ' A click gives no focus to a grid whose window has none (e.g. after a modal window).
+            If Not grid.ContainsFocus Then grid.Focus()
+        ElseIf Not source.AllowNew AndAlso e.RowIndex < grid.RowCount - 1 Then
+            ' Left without a row added, the grid's last row is its new row again; else it is rebuilt.
+            If grid.RowCount = source.Count + 1 Then
+                source.AllowNew = True
+                source.RaiseListChangedEvents = True
+            Else
+                Rebuild(grid)
+            End If
         End If
+    End Sub
+
+    Sub CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+        Dim source As BindingSource = CType(sender, DataGridView).DataSource
+        If Not source.AllowNew AndAlso e.RowIndex = source.Count Then CType(source.List, DataView).AddNew()
     End Sub
 
     Sub RowLeave(sender As Object, e As DataGridViewCellEventArgs)
@@ -169,22 +183,32 @@ Module BoundGridNewRow
         If Not source.AllowNew AndAlso e.RowIndex = source.Count - 1 AndAlso CType(source(e.RowIndex), DataRowView).IsNew Then
             Dim row As DataRowView = source(e.RowIndex)
             Try
-                If row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then row.CancelEdit() Else row.EndEdit()
+                If row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then
+                    row.CancelEdit()
+                    Return
+                End If
+                row.EndEdit()
             Catch ex As DataException
                 ' A row that the table refuses (e.g. a name it already holds) is dropped with a warning,
                 ' where the grid's own path would show its data error.
                 row.CancelEdit()
                 MessageBox.Show(MyDict.GetString("ErrorDuplicatedData"), MyDict.WARNING(), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
             End Try
-            ' Once the current event is over the grid rebuilds its rows, and then its new row.
-            grid.BeginInvoke(New Action(Sub()
-                                            Dim cell As Point = grid.CurrentCellAddress
-                                            grid.AllowUserToAddRows = False
-                                            source.RaiseListChangedEvents = True
-                                            source.AllowNew = True
-                                            grid.AllowUserToAddRows = True
-                                            If cell.X >= 0 Then grid.CurrentCell = grid(cell.X, cell.Y)
-                                        End Sub))
+            Rebuild(grid)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Once the current event is over the grid rebuilds its rows, and then its new row.
+    ''' </summary>
+    Private Sub Rebuild(grid As DataGridView)
+        Dim source As BindingSource = grid.DataSource
+        grid.BeginInvoke(New Action(Sub()
+                                        Dim cell As Point = grid.CurrentCellAddress
+                                        source.RaiseListChangedEvents = True
+                                        source.AllowNew = True
+                                        If cell.X >= 0 Then grid.CurrentCell = grid(cell.X, cell.Y)
+                                    End Sub))
     End Sub
 End Module

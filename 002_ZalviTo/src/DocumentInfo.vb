@@ -151,6 +151,9 @@ Public Class DocumentInfo
     Private Sub dgvMIdentification_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDocumentHeaders.RowEnter, dgvConstructorIdentification.RowEnter, dgvMachineIdentification.RowEnter
         BoundGridNewRow.RowEnter(sender, e)
     End Sub
+    Private Sub dgvMIdentification_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dgvDocumentHeaders.CellBeginEdit, dgvConstructorIdentification.CellBeginEdit, dgvMachineIdentification.CellBeginEdit
+        BoundGridNewRow.CellBeginEdit(sender, e)
+    End Sub
     Private Sub dgvMIdentification_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDocumentHeaders.RowLeave, dgvConstructorIdentification.RowLeave, dgvMachineIdentification.RowLeave,
                                                                                       dgvDocumentHeaders.CellEndEdit, dgvConstructorIdentification.CellEndEdit, dgvMachineIdentification.CellEndEdit
         BoundGridNewRow.RowLeave(sender, e)

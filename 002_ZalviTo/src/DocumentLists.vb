@@ -259,6 +259,10 @@ Public Class DocumentLists
         BoundGridNewRow.RowEnter(sender, e)
     End Sub
 
+    Private Sub dgvChecks_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles dgvDesignMeasuresChecks.CellBeginEdit, dgvComplementaryMeasuresChecks.CellBeginEdit
+        BoundGridNewRow.CellBeginEdit(sender, e)
+    End Sub
+
     Private Sub dgvChecks_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDesignMeasuresChecks.RowLeave, dgvComplementaryMeasuresChecks.RowLeave,
                                                                                            dgvDesignMeasuresChecks.CellEndEdit, dgvComplementaryMeasuresChecks.CellEndEdit
         BoundGridNewRow.RowLeave(sender, e)

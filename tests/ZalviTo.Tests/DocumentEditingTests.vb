@@ -198,6 +198,24 @@ Public Class DocumentEditingTests
     End Sub
 
     <Fact>
+    Public Sub CheckGridTakesTwoTypedRowsWhenEnteredWithoutTheFocus()
+        Dim lists = Shown(New DocumentLists, Sub(c) c.Setup(doc))
+        Dim g = lists.dgvComplementaryMeasuresChecks
+        Dim count = dm.CPM_CheckMethod.Count
+        lists.dgvTasks.Focus()
+        For Each name In {"Prova in campo", "Collaudo"}
+            g.CurrentCell = g.Rows(g.RowCount - 1).Cells(0)
+            Assert.True(g.ContainsFocus)
+            g.BeginEdit(True)
+            g.EditingControl.Text = name
+            g.EndEdit()
+            Application.DoEvents()
+        Next
+        Assert.Equal({"Prova in campo", "Collaudo"}, dm.CPM_CheckMethod.Skip(count).Select(Function(r) r.CPM_CK_Description))
+        Assert.Equal(count + 2, g.RowCount - 1)
+    End Sub
+
+    <Fact>
     Public Sub ChapterNewEditAndDeleteRenumbers()
         Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
         Dim count = dm.DocumentChapters.Count
