@@ -95,6 +95,9 @@ Public Class NormSrList
 
     Private Sub RefreshSR_List() Handles CurrentDoc.ReloadSrList
         CaricaElencoVociInResTreeView()
+        ' The reload forgets the current requirement (Mono's cleared tree keeps its selected node).
+        trvEsrList.SelectedNode = Nothing
+        _currentSr = Nothing
         RefreshView_EsrDetails()
     End Sub
 
@@ -529,6 +532,7 @@ Public Class NormSrList
     Private Sub trvEsrList_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles trvEsrList.KeyDown
         ' F2 toggles between forced IRRELEVANT and the calculated value. The radio state is then
         ' redrawn under the EditingEnabled guard.
+        If _currentSr Is Nothing Then Exit Sub
         If e.KeyCode = Keys.F2 Then
             If rbtIrrelevant.Checked Then
                 StatoSr_ImpostaValore_Calcolato()
@@ -540,6 +544,8 @@ Public Class NormSrList
     End Sub
 
     Private Sub tbxCommento_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbxCommento.TextChanged
+        ' The details emptied with no requirement selected clear the box, as in EsrList.
+        If _currentSr Is Nothing Then Exit Sub
         ' Must be computed before Comment is assigned, since afterwards both sides are equal.
         ' Recalculation happens only when the comment switches between empty and non-empty. For
         ' example, "" to "x" recalculates, but "x" to "xy" does not.

@@ -321,6 +321,29 @@ Public Class StandardsTests
     End Sub
 
     <Fact>
+    Public Sub HidingThePartOfTheSelectedRequirementEmptiesTheDetails()
+        Dim ed = Editor(Standard())
+        ed.Show()
+        ed.DocumentTabControl.SelectedTab = ed.TabPage3
+        Dim list = Page(ed)
+        list.trvEsrList.SelectedNode = list.trvEsrList.Nodes(1).Nodes(0)
+        list.tbxCommento.Text = "Checked"
+        Dim sr = CType(list.trvEsrList.SelectedNode.Tag, HsNormSr)
+        Dim showPart5 = Sub(visible As Boolean) Answering(Sub() ed.GestioneElenchiRS(),
+                                                          Sub(f)
+                                                              All(f).OfType(Of CheckBox).Single(Function(c) c.Text = "5. Part").Checked = visible
+                                                              CType(f, DocNormsSrManager).OK_Button.PerformClick()
+                                                          End Sub)
+        showPart5(False)
+        list.RefreshLayout()
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list.trvEsrList, {New KeyEventArgs(Keys.F2)})
+        Assert.Equal({"", "", "False"}, {list.tbxSrDescr.Text, list.tbxCommento.Text, list.tbxCommento.Enabled.ToString()})
+        Assert.Equal({"Checked", "False"}, {sr.Status.Comment, sr.Status.Forced.ToString()})
+        showPart5(True)
+        Assert.Equal({"4. Part", "5. Part"}, Roots(list.trvEsrList))
+    End Sub
+
+    <Fact>
     Public Sub PartsAndDirectivesChosenInTheEhsrManagerShowInTheTree()
         Dim ed = Editor()
         Dim esr = ed.currentEsrList
