@@ -154,7 +154,8 @@ Module BoundGridNewRow
     Sub RowEnter(sender As Object, e As DataGridViewCellEventArgs)
         Dim grid As DataGridView = CType(sender, DataGridView)
         Dim source As BindingSource = grid.DataSource
-        If e.RowIndex = source.Count AndAlso source.AllowNew AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+        ' The grid's own new row: while a row is deleted, the table is already a row shorter than the grid.
+        If e.RowIndex = grid.NewRowIndex AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
             source.RaiseListChangedEvents = False
             source.AllowNew = False
             ' Entering the new row may have moved the binding, and with it the grid, to the last row.

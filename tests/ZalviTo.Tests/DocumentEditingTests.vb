@@ -216,6 +216,25 @@ Public Class DocumentEditingTests
     End Sub
 
     <Fact>
+    Public Sub CheckGridTakesTwoTypedRowsAfterItsLastRowIsDeleted()
+        Dim lists = Shown(New DocumentLists, Sub(c) c.Setup(doc))
+        Dim g = lists.dgvDesignMeasuresChecks
+        SelectRow(g, g.RowCount - 2)
+        g.Rows(g.RowCount - 2).Selected = True
+        GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Delete)})
+        Dim count = dm.RRS_CheckMethod.Count
+        For Each name In {"Primo metodo", "Secondo metodo"}
+            g.CurrentCell = g.Rows(g.RowCount - 1).Cells(0)
+            g.BeginEdit(True)
+            g.EditingControl.Text = name
+            g.EndEdit()
+            Application.DoEvents()
+        Next
+        Assert.Equal({"Primo metodo", "Secondo metodo"}, dm.RRS_CheckMethod.Skip(count).Select(Function(r) r.RRS_CK_Description))
+        Assert.Equal(count + 2, g.RowCount - 1)
+    End Sub
+
+    <Fact>
     Public Sub ChapterNewEditAndDeleteRenumbers()
         Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
         Dim count = dm.DocumentChapters.Count
