@@ -215,6 +215,7 @@ Public Module AppOptions
         r = UsrParameters.NewApplicationOptionsRow
         r.OPT_Name = "Thesaurus"
         r.OPT_Value = Boolean.FalseString
+        UsrParameters.AddApplicationOptionsRow(r)
     End Sub
 
     ''' <summary>
