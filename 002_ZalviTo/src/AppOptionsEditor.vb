@@ -33,7 +33,7 @@ Public Class AppOptionsEditor
         ' A negative stored interval falls back to 5, the control's minimum (range 5 to 60 in
         ' steps of 5).
         If AppOptions.AutoSaveInterval >= 0 Then
-            numAutoSaveInterval.Value = AppOptions.AutoSaveInterval
+            numAutoSaveInterval.Value = Math.Min(Math.Max(AppOptions.AutoSaveInterval, numAutoSaveInterval.Minimum), numAutoSaveInterval.Maximum)
         Else
             numAutoSaveInterval.Value = 5
         End If
@@ -45,6 +45,7 @@ Public Class AppOptionsEditor
         ckbRR_ReducedPrint.Checked = AppOptions.ReducedPrintForRR
         ckbSpellCheck.Checked = AppOptions.SpellCheck
         ckbThesaurus.Checked = AppOptions.Thesaurus
+        ckbSpellCheck_CheckedChanged(ckbSpellCheck, EventArgs.Empty)
     End Sub
 
 #End Region
