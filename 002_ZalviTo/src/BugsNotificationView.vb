@@ -47,7 +47,7 @@ Partial Friend Class BugsNotificationView
 
     Private Function GetFileName() As String
         Dim res As String = String.Empty
-        Dim SFD As New SaveFileDialog
+        Using SFD As New SaveFileDialog
         SFD.Filter = "Testo semplice|*.txt"
         SFD.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         ' The default name comes from the title: spaces become underscores, then characters
@@ -67,6 +67,7 @@ Partial Friend Class BugsNotificationView
                 End If
             End If
         End If
+        End Using
         Return res
     End Function
 
