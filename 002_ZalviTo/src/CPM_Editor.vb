@@ -232,6 +232,9 @@ Public Class CPM_Editor
     End Sub
 
     Private Sub Cancel_Button_Click(sender As System.Object, e As System.EventArgs) Handles Cancel_Button.Click
+        Dim img As Image = Me.PictureBox1.Image
+        Me.PictureBox1.Image = Nothing
+        If img IsNot Nothing Then img.Dispose()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
@@ -449,9 +452,9 @@ Public Class CPM_Editor
 
 
         For Each trv As TreeView In Me.TrvResDictionary.Values
-            ' Each tree needs at least one node. An empty tree makes Item(0) throw, and OpenDialog
-            ' then returns Abort.
-            trv.TopNode = trv.Nodes.Item(0)
+            ' A tree with no nodes, for example a visible directive whose parts are all hidden, is
+            ' skipped.
+            If trv.Nodes.Count > 0 Then trv.TopNode = trv.Nodes.Item(0)
         Next
 
     End Sub
@@ -478,7 +481,7 @@ Public Class CPM_Editor
 
 
         For Each trv As TreeView In Me.TrvRsDictionary.Values
-            trv.TopNode = trv.Nodes.Item(0)
+            If trv.Nodes.Count > 0 Then trv.TopNode = trv.Nodes.Item(0)
         Next
 
     End Sub
@@ -568,14 +571,15 @@ Public Class CPM_Editor
                 .CPM_Description = Me.tbxCpmDescription.Text
                 .CPM_CheckMethod_Ref = CStr(Me.cmbTipoDiControllo.SelectedValue)
                 .CPM_CircuitalSolution = Me.ckbSoluzioneImpiantistica.Checked
-                If .CPM_CircuitalSolution Then
+                If .CPM_CircuitalSolution AndAlso Me.cmbCSClassification.SelectedValue IsNot Nothing AndAlso Me.cmbCSType.SelectedValue IsNot Nothing Then
                     .CPM_CircuitalSolutionClassificationId = CInt(Me.cmbCSClassification.SelectedValue)
                     .CPM_CircuitalSolutionTypeId = CInt(Me.cmbCSType.SelectedValue)
                     .CPM_CircuitalSolutionTypeFullDescription = GetCircuitalSolutionTypeFullDescription(.CPM_CircuitalSolutionTypeId)
                 Else
                     .SetCPM_CircuitalSolutionClassificationIdNull()
                     .SetCPM_CircuitalSolutionTypeIdNull()
-                    ' "-" is the full description used when the measure is not a circuit solution.
+                    ' "-" is the full description used when the measure is not a circuit solution or has no
+                    ' classification and type selected.
                     .CPM_CircuitalSolutionTypeFullDescription = "-"
                 End If
 
@@ -619,7 +623,7 @@ Public Class CPM_Editor
 
         Catch ex As Exception
             ' Fields already written to EditedCpmRow before the exception stay changed.
-            Return False
+            Throw
         End Try
 
     End Function
@@ -629,10 +633,10 @@ Public Class CPM_Editor
         Dim esrId As Integer
 
         ' GetCPM_ESRRows returns an array, so deleting rows inside this loop does not disturb the
-        ' enumeration. Every linked ESR must have a node in EsrNodesList, or Item throws and the
-        ' save returns False.
+        ' enumeration. A stored link to an ESR with no node in the tree is kept as it is.
         For Each esr_cpm As [Lib].DocumentModel.CPM_ESRRow In Me.EditedCpmRow.GetCPM_ESRRows
             esrId = esr_cpm.ESR_IdRef
+            If Not Me.EsrNodesList.ContainsKey(esrId) Then Continue For
             esr_cpm.Delete()
             CType(Me.EsrNodesList.Item(esrId).Tag, CeDirectiveEhsr).UpdateStatusValueUp()
         Next
@@ -689,13 +693,18 @@ Public Class CPM_Editor
 
         Dim kRet As String = String.Empty
 
-        If SalvaRecordCPM() Then
-            kRet = "DONE"
-        Else
-            ' Every False from SalvaRecordCPM shows this message. That includes an empty
-            ' description, a missing linked item and an exception during the save.
-            kRet = MyDict.GetString("ErrorDuplicatedData")
-        End If
+        Try
+            If SalvaRecordCPM() Then
+                kRet = "DONE"
+            Else
+                ' Every False from SalvaRecordCPM shows this message. That includes an empty
+                ' description and a missing linked item.
+                kRet = MyDict.GetString("ErrorDuplicatedData")
+            End If
+        Catch ex As Exception
+            BugsController.ShowNotification(ex)
+            kRet = "ABORTED"
+        End Try
 
         Return kRet
 
