@@ -122,6 +122,7 @@ Public Class CeDirectiveEhsr
         Next
         If Statuses.IndexOf(CeDirectiveEhsrStatus.EsrStatusValue.UNDEFINED) >= 0 Then Return CeDirectiveEhsrStatus.EsrStatusValue.UNDEFINED
         If Statuses.IndexOf(CeDirectiveEhsrStatus.EsrStatusValue.NOT_COMPLIED) >= 0 Then Return CeDirectiveEhsrStatus.EsrStatusValue.NOT_COMPLIED
+        If Statuses.IndexOf(CeDirectiveEhsrStatus.EsrStatusValue.INCOMPLETE) >= 0 Then Return CeDirectiveEhsrStatus.EsrStatusValue.INCOMPLETE
         If Statuses.IndexOf(CeDirectiveEhsrStatus.EsrStatusValue.COMMENTED) >= 0 Then Return CeDirectiveEhsrStatus.EsrStatusValue.COMMENTED
         If Statuses.IndexOf(CeDirectiveEhsrStatus.EsrStatusValue.COMPLIED) >= 0 Then Return CeDirectiveEhsrStatus.EsrStatusValue.COMPLIED
         If Statuses.IndexOf(CeDirectiveEhsrStatus.EsrStatusValue.IRRELEVANT) >= 0 Then Return CeDirectiveEhsrStatus.EsrStatusValue.IRRELEVANT

@@ -341,7 +341,7 @@ Public Class DocumentRulesTests
         Link(dm.RRS_ESR, "RRS_IdRef", rrs.RRS_Id, "ESR_IdRef", 8)
         Assert.Equal({EsrStatusValue.COMPLIED, EsrStatusValue.COMPLIED}, computed())
         rrs.RRS_NotCompleted = True
-        Assert.Equal(EsrStatusValue.INCOMPLETE, computed()(0))
+        Assert.Equal({EsrStatusValue.INCOMPLETE, EsrStatusValue.INCOMPLETE}, computed())
         esr.Status.SetForced(EsrStatusValue.IRRELEVANT)
         rrs.RRS_NotCompleted = False
         Assert.Equal({EsrStatusValue.IRRELEVANT, EsrStatusValue.IRRELEVANT}, computed())
