@@ -18,8 +18,7 @@ Public Class CeDirectiveEhsrStatus
 
     Public Property Visible As Boolean
         Get
-            _Status.IsESRVisibleNull()
-            Return _Status.ESRVisible
+            Return If(_Status.IsESRVisibleNull(), True, _Status.ESRVisible)
         End Get
         Set(value As Boolean)
             _Status.ESRVisible = value
