@@ -38,7 +38,7 @@ Public Class CryptoUtility
 	Public Shared Function CalculateFileHashAsString(fullFileName As String, Optional mode As CryptoMode = CryptoMode.MD5) As String
 		Dim bytesHash As String = String.Empty
 		If File.Exists(fullFileName) Then
-			Dim objFileToHash As New IO.FileStream(fullFileName, IO.FileMode.Open, FileAccess.Read)
+			Using objFileToHash As New IO.FileStream(fullFileName, IO.FileMode.Open, FileAccess.Read)
 			Dim bytesCalculatedHash() As Byte = Nothing
 			Select Case mode
 				Case CryptoMode.MD5
@@ -49,6 +49,7 @@ Public Class CryptoUtility
 					bytesCalculatedHash = sha1.ComputeHash(objFileToHash)
 			End Select
 			bytesHash = ByteArrayToString(bytesCalculatedHash)
+			End Using
 		End If
 		Return bytesHash
 	End Function
@@ -59,7 +60,7 @@ Public Class CryptoUtility
 	Public Shared Function CalculateFileHashAsStringByteFormatted(fullFileName As String, Optional mode As CryptoMode = CryptoMode.MD5) As String
 		Dim bytesHash As String = String.Empty
 		If File.Exists(fullFileName) Then
-			Dim objFileToHash As New IO.FileStream(fullFileName, IO.FileMode.Open, FileAccess.Read)
+			Using objFileToHash As New IO.FileStream(fullFileName, IO.FileMode.Open, FileAccess.Read)
 			Dim bytesCalculatedHash() As Byte = Nothing
 			Select Case mode
 				Case CryptoMode.MD5
@@ -70,6 +71,7 @@ Public Class CryptoUtility
 					bytesCalculatedHash = sha1.ComputeHash(objFileToHash)
 			End Select
 			bytesHash = ByteArrayToStringByteFormatted(bytesCalculatedHash)
+			End Using
 		End If
 		Return bytesHash
 	End Function
@@ -80,7 +82,7 @@ Public Class CryptoUtility
 	Public Shared Function CalculateFileHashAsByteArray(fullFileName As String, Optional mode As CryptoMode = CryptoMode.MD5) As Byte()
 		Dim bytesHash() As Byte = Nothing
 		If File.Exists(fullFileName) Then
-			Dim objFileToHash As New IO.FileStream(fullFileName, IO.FileMode.Open, FileAccess.Read)
+			Using objFileToHash As New IO.FileStream(fullFileName, IO.FileMode.Open, FileAccess.Read)
 			Select Case mode
 				Case CryptoMode.MD5
 					Dim md5 As New MD5CryptoServiceProvider
@@ -89,6 +91,7 @@ Public Class CryptoUtility
 					Dim sha1 As New SHA1CryptoServiceProvider
 					bytesHash = sha1.ComputeHash(objFileToHash)
 			End Select
+			End Using
 		End If
 		Return bytesHash
 	End Function
