@@ -55,6 +55,8 @@ Public Class DZ_Editor
    Private Sub DangerousZonesEditor_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
       ' No temp image can exist in delete or view mode, because both image buttons are disabled
       ' there. After a delete, the row also can no longer give its id.
+      ' The shown image is released in every mode.
+      PictureBox1.Image.Dispose()
       If FormMode <> OpenFormMode.Elimina AndAlso FormMode <> OpenFormMode.Visualizza Then
          Try
             ' Image.FromFile keeps the file locked until the image is disposed, so dispose comes
@@ -369,16 +371,17 @@ Public Class DZ_Editor
             'if the record has relations with some EPHs or some LPs then try to solve them
             If MessageBox.Show(sMess, MyDict.WARNING, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                Try
-                  PictureBox1.Image.Dispose()
                   'as the image needs to be deleted
                   Dim imgFullFileName = GetImgFullFileName(ImgNameType.Current)
+
+                  'execute the command
+                  DzTable.RemoveDangerousZonesRow(CurrentDzRow)
+
+                  PictureBox1.Image.Dispose()
                   'as the form is close the image fille must be deleted
                   If File.Exists(imgFullFileName) Then
                      File.Delete(imgFullFileName)
                   End If
-
-                  'execute the command
-                  DzTable.RemoveDangerousZonesRow(CurrentDzRow)
                   sRes = "DONE"
                Catch ex As Data.InvalidConstraintException
                   ' The data set refuses the delete while related rows still depend on this zone.
