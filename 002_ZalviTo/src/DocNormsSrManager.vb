@@ -129,7 +129,10 @@ Public Class DocNormsSrManager
     End Sub
     Private Sub ResizeCheckBoxToFitTheText(ByVal ckb As CheckBox)
         Dim CurSize As Size = ckb.Size
-        Dim MySize As SizeF = ckb.CreateGraphics.MeasureString(ckb.Text, ckb.Font, CurSize.Width)
+        Dim MySize As SizeF
+        Using g As Graphics = ckb.CreateGraphics
+            MySize = g.MeasureString(ckb.Text, ckb.Font, CurSize.Width)
+        End Using
         ' Wrapped text height is rounded up and 10 px is added; a measured 31.2 gives 42.
         ckb.Size = New Size(CurSize.Width, Math.Ceiling(MySize.Height) + 10)
     End Sub
