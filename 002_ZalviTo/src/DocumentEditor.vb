@@ -24,8 +24,7 @@ Public Class DocumentEditor
   End Sub
 
   ''' <summary>
-  ''' Any exception during setup is shown here and swallowed, so a caller can get an editor whose
-  ''' tabs are only partly set up.
+  ''' Any exception during setup is shown here and then rethrown, so the caller gets no editor.
   ''' </summary>
   Private Sub New(doc As Vm3_Document)
     Me.New()
@@ -47,6 +46,7 @@ Public Class DocumentEditor
 
     Catch ex As Exception
       MessageBox.Show(ex.Message, MyDict.ERROR, MessageBoxButtons.OK, MessageBoxIcon.Error)
+      Throw
     End Try
   End Sub
 
@@ -91,8 +91,8 @@ Public Class DocumentEditor
     ' lavora su un Vm3_Document che non sia nelle sue condizioni iniziali
     Dim doc As New Vm3_Document()
 
-    ' Exceptions raised inside the editor constructor are handled there, so these catches mainly
-    ' cover OpenExistingDocument.
+    ' Exceptions raised inside the editor constructor are shown there and rethrown, so these
+    ' catches cover both OpenExistingDocument and the constructor.
     Try
       doc.OpenExistingDocument(nomeFile)
       GetNew = (New DocumentEditor(doc))
@@ -363,14 +363,16 @@ Public Class DocumentEditor
           e.Cancel = True
           Exit Sub
         Case Windows.Forms.DialogResult.Yes
-          ' The result of Salva is not checked, so closing continues even if the user cancels the
-          ' save dialog.
-          Me.Salva()
+          ' If the save does not complete, the form stays open.
+          If Me.Salva() <> Windows.Forms.DialogResult.OK Then
+            e.Cancel = True
+            Exit Sub
+          End If
       End Select
     End If
 
-    ' Reached on Yes, on No and on every no-prompt path, so the document is always finalized once
-    ' the close goes ahead.
+    ' Reached on a successful Yes, on No and on every no-prompt path, so the document is always
+    ' finalized once the close goes ahead.
     Try
       ' chiusura dell'oggetto documento con salvataggio automatico...
       CurrentDoc.FinalizeDocument()
