@@ -300,6 +300,7 @@ Public Class DocumentLists
         btnLPEdit.Enabled = dgvMachineLifeCiclePhases.RowCount > 0
         btnEPRemove.Enabled = dgvExposedPersons.RowCount > 0
 
+        btnTaskEdit.Enabled = dgvTasks.RowCount > 0
         btnTaskRemove.Enabled = dgvTasks.RowCount > 0
 
     End Sub
