@@ -38,14 +38,17 @@ Friend Module FileCompressor
     Private Function LoadCompressedStream(path As String) As IO.MemoryStream
         Dim dstStream As IO.Stream = New IO.MemoryStream()
         Dim srcStream As IO.FileStream = IO.File.OpenRead(path)
-        Dim decStream As IO.Stream = GetCompressor(srcStream, IO.Compression.CompressionMode.Decompress)
-        Dim i As Integer = decStream.ReadByte()
-        While i <> -1
-            dstStream.WriteByte(CType(i, Byte))
-            i = decStream.ReadByte()
-        End While
-        srcStream.Close()
-        decStream.Dispose()
+        Try
+            Dim decStream As IO.Stream = GetCompressor(srcStream, IO.Compression.CompressionMode.Decompress)
+            Dim i As Integer = decStream.ReadByte()
+            While i <> -1
+                dstStream.WriteByte(CType(i, Byte))
+                i = decStream.ReadByte()
+            End While
+            decStream.Dispose()
+        Finally
+            srcStream.Close()
+        End Try
 
         Return CType(dstStream, IO.MemoryStream)
     End Function
