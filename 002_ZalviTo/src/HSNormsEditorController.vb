@@ -91,7 +91,10 @@ Public Class HSNormsEditorController
 
         ' This list is rebuilt from scratch, so numbering starts again.
         counter = 0
+        _model.EnforceConstraints = False
+        _model.SRL_HSCK.Clear()
         _model.SR_List.Clear()
+        _model.EnforceConstraints = True
         _StdStatus.STDParts = String.Empty
         For Each row In tmpModel.SR_List
             If dict.ContainsKey(row.SR_UID) Then
