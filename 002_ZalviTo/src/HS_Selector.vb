@@ -169,7 +169,7 @@ Public Class HS_Selector
                     row.Cells(HSEndValidity.Index).Value = My.Resources.OK_Arancio
                 End If
                 row.Cells(HSEndValidity.Index).ToolTipText = CType(row.Cells(HSEndValidityDateTime.Index).Value, String)
-                If Not IsDBNull(row.Cells(HSEndValidity.Index)) Then
+                If Not IsDBNull(row.Cells(HSReplacedNorm.Index).Value) Then
                     With row.Cells(HSEndValidity.Index)
                         .ToolTipText &= vbCrLf & row.Cells(HSReplacedNorm.Index).Value
                     End With
