@@ -632,8 +632,13 @@ Public Class HZ_Editor
             Return True
 
         Catch ex As Exception
-            ' Any failure in the block, the invalid-mode throw included, returns False, which
-            ' EseguiComando reports with the same ErrorDuplicatedData text as a real duplicate.
+            ' Any failure in the block, the invalid-mode throw included, is shown and returns False;
+            ' a hazard row created in this attempt is removed again.
+            If Me.Command = OpenFormMode.Nuovo AndAlso Not IsNothing(Me.CurrentHzRow) Then
+                Me.CurrentHzRow.Delete()
+                Me.CurrentHzRow = Nothing
+            End If
+            BugsController.ShowNotification(ex)
             Return False
         End Try
 
