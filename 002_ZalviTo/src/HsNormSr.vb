@@ -196,8 +196,8 @@ Public Class HsNormSr
     End Function
 
     ''' <summary>
-    ''' The first status found in this order wins: UNDEFINED, NOT_COMPLIED, COMMENTED, COMPLIED,
-    ''' IRRELEVANT. DEFINITION children are skipped, e.g. {DEFINITION, COMPLIED} gives COMPLIED.
+    ''' The first status found in this order wins: UNDEFINED, NOT_COMPLIED, INCOMPLETE, COMMENTED,
+    ''' COMPLIED, IRRELEVANT. DEFINITION children are skipped, e.g. {DEFINITION, COMPLIED} gives COMPLIED.
     ''' A group with no children gives UNDEFINED.
     ''' </summary>
     Private Function GetDefaultStatusValue_Group(calculated As Boolean) As HsNormSrStatus.SrStatusValue
@@ -212,6 +212,10 @@ Public Class HsNormSr
 
         If SonStatusValueList.IndexOf(HsNormSrStatus.SrStatusValue.NOT_COMPLIED) >= 0 Then
             Return HsNormSrStatus.SrStatusValue.NOT_COMPLIED
+        End If
+
+        If SonStatusValueList.IndexOf(HsNormSrStatus.SrStatusValue.INCOMPLETE) >= 0 Then
+            Return HsNormSrStatus.SrStatusValue.INCOMPLETE
         End If
 
         If SonStatusValueList.IndexOf(HsNormSrStatus.SrStatusValue.COMMENTED) >= 0 Then

@@ -438,7 +438,7 @@ Public Class StandardsTests
         Assert.Equal({HsNormSrStatus.SrStatusValue.COMPLIED, HsNormSrStatus.SrStatusValue.DEFINITION, HsNormSrStatus.SrStatusValue.COMPLIED}, state())
         rrs.RRS_NotCompleted = True
         req.Status.SetCalculated()
-        Assert.Equal(HsNormSrStatus.SrStatusValue.INCOMPLETE, req.Status.ID)
+        Assert.Equal({HsNormSrStatus.SrStatusValue.INCOMPLETE, HsNormSrStatus.SrStatusValue.DEFINITION, HsNormSrStatus.SrStatusValue.INCOMPLETE}, state())
         req.Status.SetForced(HsNormSrStatus.SrStatusValue.IRRELEVANT)
         Assert.Equal({HsNormSrStatus.SrStatusValue.IRRELEVANT, HsNormSrStatus.SrStatusValue.DEFINITION, HsNormSrStatus.SrStatusValue.IRRELEVANT}, state())
         doc.FinalizeDocument()
