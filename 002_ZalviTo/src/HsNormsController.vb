@@ -24,7 +24,9 @@ Public Class HsNormsController
         'inizializzo la classe che gestisce i controlli logici
         Dim document As New DocumentModel()
         Dim filename As String = String.Format("standards_{0}.xml", lang)
-        document.ReadXml(ResxUtility.GetEmbeddedFileStream("ZalviTo", filename))
+        Using stream As System.IO.Stream = ResxUtility.GetEmbeddedFileStream("ZalviTo", filename)
+            document.ReadXml(stream)
+        End Using
         Return New HsNormsController(document)
     End Function
 
