@@ -125,7 +125,7 @@ Public Class HsSelector
                     row.Cells(Me.HSEndValidity.Index).Value = My.Resources.OK_Arancio
                 End If
                 row.Cells(Me.HSEndValidity.Index).ToolTipText = row.Cells(Me.HSEndValidityDateTime.Index).Value
-                If Not IsDBNull(row.Cells(Me.HSEndValidity.Index)) Then
+                If Not IsDBNull(row.Cells(Me.HSReplacedNorm.Index).Value) Then
                     With row.Cells(Me.HSEndValidity.Index)
                         .ToolTipText &= vbCrLf & row.Cells(Me.HSReplacedNorm.Index).Value
                     End With
