@@ -62,10 +62,18 @@ Public Class ImageSizeEditor
             labOriginalImgFileName.Text = Path.GetFileName(pbxOriginalImage.ImageLocation)
             ' Loads the file twice, so the original and the preview are separate images, and a
             ' crop replaces only the preview.
-            pbxOriginalImage.Image = Image.FromFile(pbxOriginalImage.ImageLocation)
+            Dim OldImage As Image = pbxOriginalImage.Image
+            Using LoadedImage As Image = Image.FromFile(pbxOriginalImage.ImageLocation)
+                pbxOriginalImage.Image = New Bitmap(LoadedImage)
+            End Using
+            If OldImage IsNot Nothing Then OldImage.Dispose()
 
             ' Resized
-            pbxResizedImage.Image = Image.FromFile(pbxOriginalImage.ImageLocation)
+            OldImage = pbxResizedImage.Image
+            Using LoadedImage As Image = Image.FromFile(pbxOriginalImage.ImageLocation)
+                pbxResizedImage.Image = New Bitmap(LoadedImage)
+            End Using
+            If OldImage IsNot Nothing Then OldImage.Dispose()
 
             ' Inizializzo gestore del frame
             _PrjManager = New ImageProjectionManager(pbxOriginalImage)
@@ -141,7 +149,7 @@ Public Class ImageSizeEditor
             SelectionBegan = False
             Exit Sub
         Else
-            SelectionBegan = True
+            SelectionBegan = (e.Button = Windows.Forms.MouseButtons.Left)
         End If
 
         Try
@@ -175,12 +183,14 @@ Public Class ImageSizeEditor
                 ' Disegno il rettangolo che verrà rimosso dall'immagine, con le impostazioni precedentemente settate nella procedura "PictureBox_MouseDown".
                 pbxOriginalImage.Refresh()
 
-                SelectionBorder.Width = e.X - SelectionBorder.X
-                SelectionBorder.Height = e.Y - SelectionBorder.Y
+                SelectionBorder.Width = Math.Min(e.X, _PrjManager.PbxImageBorder.Right) - SelectionBorder.X
+                SelectionBorder.Height = Math.Min(e.Y, _PrjManager.PbxImageBorder.Bottom) - SelectionBorder.Y
 
                 ' Draws straight on the control, not on the image, so the rectangle never reaches
                 ' the saved picture.
-                pbxOriginalImage.CreateGraphics.DrawRectangle(cropPen, SelectionBorder)
+                Using g As Graphics = pbxOriginalImage.CreateGraphics
+                    g.DrawRectangle(cropPen, SelectionBorder)
+                End Using
 
                 SelectionSize.Text = _PrjManager.GetStatusBarString(SelectionBorder)
 
@@ -217,12 +227,17 @@ Public Class ImageSizeEditor
 
             ' Righe per ridimensionare l'immagine originale senza rovinarla
             ' Si crea una copia virtuale da modificare, in memoria, lasciando intatto l'originale
-            Dim TempImagine As New Bitmap(pbxOriginalImage.Image, pbxOriginalImage.Image.Width, pbxOriginalImage.Image.Height)
-            Dim ImageCropped As New Bitmap(Rect.Width, Rect.Height)
-            ' Copies the Rect area of the source into the new bitmap at its top-left corner.
-            Graphics.FromImage(ImageCropped).DrawImage(TempImagine, 0, 0, Rect, GraphicsUnit.Pixel)
+            Using TempImagine As New Bitmap(pbxOriginalImage.Image, pbxOriginalImage.Image.Width, pbxOriginalImage.Image.Height)
+                Dim ImageCropped As New Bitmap(Rect.Width, Rect.Height)
+                ' Copies the Rect area of the source into the new bitmap at its top-left corner.
+                Using g As Graphics = Graphics.FromImage(ImageCropped)
+                    g.DrawImage(TempImagine, 0, 0, Rect, GraphicsUnit.Pixel)
+                End Using
 
-            pbxResizedImage.Image = ImageCropped
+                Dim OldPreview As Image = pbxResizedImage.Image
+                pbxResizedImage.Image = ImageCropped
+                If OldPreview IsNot Nothing Then OldPreview.Dispose()
+            End Using
 
         Catch ex As Exception
         End Try
@@ -245,15 +260,15 @@ Public Class ImageSizeEditor
         End Property
 
         ''' <summary>
-        ''' Maps the picture box onto the image as it is drawn fitted and centred. The longer image
-        ''' side fills the box and the other side is centred. Example: box 400x300, image 800x400
+        ''' Maps the picture box onto the image as it is drawn fitted and centred. The image side
+        ''' that limits the fit fills the box and the other side is centred. Example: box 400x300, image 800x400
         ''' gives ScaleFactor 0.5, frame 400x200 at Y = 50.
         ''' </summary>
         Public Sub New(ByVal pbxItem As PictureBox)
             ' Reads the image size once, so a new manager is built each time the image changes,
             ' after the image has been set.
             OriginalDim = pbxItem.Image.Size
-            If pbxItem.Image.Width > pbxItem.Image.Height Then
+            If pbxItem.Image.Width / pbxItem.Image.Height > pbxItem.Width / pbxItem.Height Then
                 ScaleFactor = pbxItem.Width / pbxItem.Image.Width
                 PbxImageFrame.X = 0
                 PbxImageFrame.Width = pbxItem.Width
@@ -306,6 +321,7 @@ Public Class ImageSizeEditor
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
+        If pbxResizedImage.Image Is Nothing Then Exit Sub
         ' Removes any file already at the target path before saving.
         If File.Exists(_CreatedImgFileName) Then
             File.Delete(_CreatedImgFileName)
@@ -358,8 +374,10 @@ Public Class ImageSizeEditor
             Dim bmp As New Bitmap(maxWidth, newHeight)
 
             ' Ridimensionamento...
-            Graphics.FromImage(bmp).DrawImage(origImage, 0, 0,
-                                              maxWidth + 1, newHeight + 1)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.DrawImage(origImage, 0, 0,
+                            maxWidth + 1, newHeight + 1)
+            End Using
             newImage = bmp
         End If
 
