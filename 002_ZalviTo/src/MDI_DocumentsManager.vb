@@ -156,9 +156,15 @@ Public Class MDI_DocumentsManager
 #Region "Salvataggio configurazione utente"
 #Region "Form Load"
     Private Sub StoreUserSettings()
-        My.Settings.MDI_WindowState = Me.WindowState
-        My.Settings.MDI_Location = Me.Location
-        My.Settings.MDI_Size = Me.Size
+        If Me.WindowState = FormWindowState.Minimized Then
+            My.Settings.MDI_WindowState = FormWindowState.Normal
+            My.Settings.MDI_Location = Me.RestoreBounds.Location
+            My.Settings.MDI_Size = Me.RestoreBounds.Size
+        Else
+            My.Settings.MDI_WindowState = Me.WindowState
+            My.Settings.MDI_Location = Me.Location
+            My.Settings.MDI_Size = Me.Size
+        End If
         My.Settings.Save()
     End Sub
 
@@ -371,9 +377,9 @@ Public Class MDI_DocumentsManager
                     Else
                         MessageBox.Show(MyDict.GetString("SAVE_Cancel"), MyDict.GetString("SAVEAS"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    ' The title becomes the chosen path whatever the save result. The duplicate
+                    ' The title becomes the chosen path only when the save succeeds. The duplicate
                     ' check and the recent-files menu treat a child's Text as its path.
-                    ActiveMdiChild.Text = selectedFile
+                    If (result = DialogResult.OK) Then ActiveMdiChild.Text = selectedFile
                     ' Deactivating and reactivating the same child forces an activation change, so
                     ' anything that follows the active child picks up the new title.
                     ' Mono cannot activate Nothing; its ActivateMdiChild raises the change by itself.
