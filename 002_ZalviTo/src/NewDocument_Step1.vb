@@ -63,9 +63,9 @@ Public Class NewDocument_Step1
 
         If itemList.Count > 0 Then
             rbtEnFile.Enabled = True
-            ' The combo stays disabled even when files are found. Only the rbtEnFile
-            ' CheckedChanged handler enables it.
-            cmbNormaTipoC.Enabled = False
+            ' The combo is enabled only while rbtEnFile is checked. The rbtEnFile
+            ' CheckedChanged handler keeps it in step afterwards.
+            cmbNormaTipoC.Enabled = rbtEnFile.Checked
             cmbNormaTipoC.SelectedIndex = 0
         Else
             rbtEnFile.Enabled = False
