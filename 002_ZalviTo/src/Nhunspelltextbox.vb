@@ -131,7 +131,7 @@ Public Class NHunspellTextBox
             ThisRichTextBox.SelectionStart = _CurrentRichTextWord.StartPos
             ThisRichTextBox.SelectionLength = _CurrentRichTextWord.Length
             If Not _Correttore.Hunspell.Spell(_CurrentRichTextWord.Text) Then
-                ThisRichTextBox.SelectionColor = Drawing.Color.Red
+                ThisRichTextBox.SelectionColor = _WorngWord_ForeColor
             Else
                 ThisRichTextBox.SelectionColor = Drawing.Color.Black
             End If
@@ -139,7 +139,7 @@ Public Class NHunspellTextBox
             ThisRichTextBox.SelectionLength = CInt(CurrentSelectionLength_beforeCheck)
             ' Text typed next takes the colour at the caret, so it is reset to black or the user
             ' would keep typing in red.
-            ThisRichTextBox.SelectionColor = Drawing.Color.Black
+            If ThisRichTextBox.SelectionLength = 0 Then ThisRichTextBox.SelectionColor = Drawing.Color.Black
         End If
     End Sub
 
@@ -177,7 +177,9 @@ Public Class NHunspellTextBox
                         Dim Meanings As New List(Of String)
                         For Each meaning In TR.Meanings
                             For Each str As String In meaning.Synonyms
-                                myContextMenu.Items.Add(str).ForeColor = _ContextMenu_Sinonimi_ForeColor
+                                Dim item As ToolStripItem = myContextMenu.Items.Add(str)
+                                item.ForeColor = _ContextMenu_Sinonimi_ForeColor
+                                item.BackColor = _ContextMenu_Sinonimi_BackColor
                             Next
                         Next
                     End If
@@ -185,7 +187,9 @@ Public Class NHunspellTextBox
             Else
                 'lista suggerimenti
                 For Each str As String In _Correttore.Hunspell.Suggest(_CurrentRichTextWord.Text)
-                    myContextMenu.Items.Add(str).ForeColor = _ContextMenu_Suggerimenti_ForeColor
+                    Dim item As ToolStripItem = myContextMenu.Items.Add(str)
+                    item.ForeColor = _ContextMenu_Suggerimenti_ForeColor
+                    item.BackColor = _ContextMenu_Suggerimenti_BackColor
                 Next
             End If
         End If
@@ -224,9 +228,9 @@ Public Class NHunspellTextBox
                 .SelectedText = newWord
                 .Select(_CurrentRichTextWord.StartPos, newWord.Length)
                 .SelectionColor = Drawing.Color.Black
-                ' The caret moves by the length difference. Replacing "accomodate" (10) with
-                ' "accommodate" (11) moves a caret at 40 to 41.
-                .SelectionStart = CurrentSelectionStart_beforeCheck + newWord.Length - _CurrentRichTextWord.Length
+                ' When the word starts before the caret, the caret moves by the length difference.
+                ' Replacing "accomodate" (10) with "accommodate" (11) moves a caret at 40 to 41.
+                .SelectionStart = If(_CurrentRichTextWord.StartPos < CurrentSelectionStart_beforeCheck, CurrentSelectionStart_beforeCheck + newWord.Length - _CurrentRichTextWord.Length, CurrentSelectionStart_beforeCheck)
                 .SelectionLength = CInt(CurrentSelectionLength_beforeCheck)
                 .SelectionColor = Drawing.Color.Black
             End With
@@ -265,7 +269,7 @@ Public Class NHunspellTextBox
             End If
             ThisRichTextBox.SelectionStart = CurrentSelectionStart_beforeCheck
             ThisRichTextBox.SelectionLength = CInt(CurrentSelectionLength_beforeCheck)
-            ThisRichTextBox.SelectionColor = Drawing.Color.Black
+            If ThisRichTextBox.SelectionLength = 0 Then ThisRichTextBox.SelectionColor = Drawing.Color.Black
         End If
     End Sub
 
