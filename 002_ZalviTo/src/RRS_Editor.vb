@@ -239,6 +239,7 @@ Public Class RRS_Editor
     '/// Annulla le modifiche effettuate
     '/// --------------------------------------------------
     Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
+        PictureBox1.Image.Dispose()
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
@@ -446,9 +447,9 @@ Public Class RRS_Editor
 
         'Setto tutti i treeview alla prima voce
         For Each trv In TrvResDictionary.Values
-            ' Nodes(0) throws on a tree with no nodes, for example a visible directive whose parts
-            ' are all hidden.
-            trv.TopNode = trv.Nodes(0)
+            ' A tree with no nodes, for example a visible directive whose parts are all hidden, is
+            ' skipped.
+            If trv.Nodes.Count > 0 Then trv.TopNode = trv.Nodes(0)
         Next
     End Sub
 
@@ -468,7 +469,7 @@ Public Class RRS_Editor
 
         'Setto tutti i treeview alla prima voce
         For Each trvRs In TrvRsDictionary.Values
-            trvRs.TopNode = trvRs.Nodes(0)
+            If trvRs.Nodes.Count > 0 Then trvRs.TopNode = trvRs.Nodes(0)
         Next
     End Sub
 
@@ -549,11 +550,11 @@ Public Class RRS_Editor
     '/// e verifica i dati da salvare
     '/// --------------------------------------------------
     Private Function SalvaRecordRRS() As Boolean
-        ' This runs outside the Try, so the ArgumentException for an unknown link mode propagates
-        ' to the OK click handler.
+        ' The ArgumentException for an unknown link mode propagates to EseguiComando, which reports
+        ' it.
         If Not ConvalidaDatiInseriti() Then Return False
 
-        ' Any exception returns False. Fields assigned to EditedRrsRow before the failing step
+        ' Any exception is passed on. Fields assigned to EditedRrsRow before the failing step
         ' stay changed.
         Try
             'Aggiorna il TableRsf con i dati correnti
@@ -561,12 +562,12 @@ Public Class RRS_Editor
                 .RRS_Description = tbxRrsDescription.Text
                 .RRS_CheckMethod_Ref = cmbTipoDiControllo.SelectedValue
                 .RRS_CircuitalSolution = Me.ckbSoluzioneImpiantistica.Checked
-                If .RRS_CircuitalSolution Then
+                If .RRS_CircuitalSolution AndAlso cmbCSClassification.SelectedValue IsNot Nothing AndAlso cmbCSType.SelectedValue IsNot Nothing Then
                     .RRS_CircuitalSolutionClassificationId = cmbCSClassification.SelectedValue
                     .RRS_CircuitalSolutionTypeId = cmbCSType.SelectedValue
                     ' The full description is copied into the row, so it must be recomputed
                     ' whenever the type changes. It is "-" when the measure is not a circuit
-                    ' solution.
+                    ' solution or has no classification and type selected.
                     .RRS_CircuitalSolutionTypeFullDescription = GetCircuitalSolutionTypeFullDescription(.RRS_CircuitalSolutionTypeId)
                 Else
                     .SetRRS_CircuitalSolutionClassificationIdNull()
@@ -618,7 +619,7 @@ Public Class RRS_Editor
             Return True
 
         Catch ex As Exception
-            Return False
+            Throw
         End Try
 
     End Function
@@ -626,10 +627,10 @@ Public Class RRS_Editor
     Private Sub SalvaLink_RRS_RES()
         Dim esrId As Integer
         ' Every existing link is deleted and then the checked nodes are added again. A stored link
-        ' to an ESR with no node in the tree makes EsrNodesList(esrId) throw, and the save then
-        ' fails.
+        ' to an ESR with no node in the tree is kept as it is.
         For Each rrs_esrRow In EditedRrsRow.GetRRS_ESRRows()
             esrId = rrs_esrRow.ESR_IdRef
+            If Not EsrNodesList.ContainsKey(esrId) Then Continue For
             rrs_esrRow.Delete()
             ' The status is updated for each affected ESR both after removal and after re-adding,
             ' so unchecked ESRs also get a new status.
@@ -672,13 +673,17 @@ Public Class RRS_Editor
     Private Function EseguiComando() As String
         Dim finalMsg As String = String.Empty
 
-        If SalvaRecordRRS() Then
-            finalMsg = "DONE"
-        Else
-            ' Every failed save shows this same message, whether validation failed or an exception
-            ' was caught.
-            finalMsg = MyDict.GetString("ErrorDuplicatedData")
-        End If
+        Try
+            If SalvaRecordRRS() Then
+                finalMsg = "DONE"
+            Else
+                ' Every failed validation shows this same message.
+                finalMsg = MyDict.GetString("ErrorDuplicatedData")
+            End If
+        Catch ex As Exception
+            BugsController.ShowNotification(ex)
+            finalMsg = "ABORTED"
+        End Try
 
         Return finalMsg
     End Function
