@@ -77,7 +77,8 @@ Public Class RR_Editor
                     ' returns OK to the caller.
                     DialogResult = Windows.Forms.DialogResult.OK
                     Close()
-                ' The user declined the deletion, so the dialog stays open with no message.
+                ' The user declined the deletion, or a failed save was already reported, so the
+                ' dialog stays open with no message.
                 Case "ABORTED"
                 Case Else
                     MessageBox.Show(sCmd, MyDict.WARNING(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -242,7 +243,11 @@ Public Class RR_Editor
             Next
             Return True
         Catch ex As Exception
-            Return False
+            ' A new risk added in this attempt is taken out again, so a retry can add it anew.
+            If FormMode = OpenFormMode.Nuovo AndAlso CurrentRrRow.RowState <> DataRowState.Detached Then
+                RrTable.RemoveResidualRisksRow(CurrentRrRow)
+            End If
+            Throw
         End Try
     End Function
 
@@ -269,13 +274,18 @@ Public Class RR_Editor
             Case OpenFormMode.Visualizza
                 Return "DONE"
             Case OpenFormMode.Nuovo, OpenFormMode.Modifica
-                If SalvaCurrentRR() Then
-                    Return "DONE"
-                Else
-                    ' Any False from the save, including a caught exception, is shown with the
-                    ' duplicate-data message.
-                    Return MyDict.GetString("ErrorDuplicatedData")
-                End If
+                Try
+                    If SalvaCurrentRR() Then
+                        Return "DONE"
+                    Else
+                        ' A False from the save means a duplicate description and is shown with
+                        ' the duplicate-data message.
+                        Return MyDict.GetString("ErrorDuplicatedData")
+                    End If
+                Catch ex As Exception
+                    BugsController.ShowNotification(ex)
+                    Return "ABORTED"
+                End Try
             Case OpenFormMode.Elimina
                 Dim ris = MessageBox.Show(MyDict.GetString("ConfirmRemove") _
                                        , MyDict.WARNING() _
