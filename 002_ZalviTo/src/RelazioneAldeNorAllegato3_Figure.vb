@@ -34,9 +34,13 @@ Public Class RelazioneAldeNorAllegato3_Figure
         Dim _resxAssemblyName As String = "ZalviTo"
         Dim _resourceFileName As String = String.Format("RelazioneAldeNorAllegato3_Figure-{0}.rdlc", lang)
         Try
-            ReportViewer1.LocalReport.LoadReportDefinition(ResxUtility.GetEmbeddedFileStream(_resxAssemblyName, _resourceFileName))
+            Using _layoutStream As System.IO.Stream = ResxUtility.GetEmbeddedFileStream(_resxAssemblyName, _resourceFileName)
+                ReportViewer1.LocalReport.LoadReportDefinition(_layoutStream)
+            End Using
         Catch ex As Exception
-            ReportViewer1.LocalReport.LoadReportDefinition(ResxUtility.GetEmbeddedFileStream(_resxAssemblyName, "RelazioneAldeNorAllegato3_Figure-it.rdlc"))
+            Using _fallbackStream As System.IO.Stream = ResxUtility.GetEmbeddedFileStream(_resxAssemblyName, "RelazioneAldeNorAllegato3_Figure-it.rdlc")
+                ReportViewer1.LocalReport.LoadReportDefinition(_fallbackStream)
+            End Using
         End Try
         ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
         ReportViewer1.ZoomMode = ZoomMode.PageWidth
