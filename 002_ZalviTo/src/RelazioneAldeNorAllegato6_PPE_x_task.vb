@@ -25,11 +25,15 @@ Public Class RelazioneAldeNorAllegato6_PPE_x_Task
         Dim file = String.Format("RelazioneAldeNorAllegato6_PPE_x_task-{0}.rdlc", lang)
 
         Try
-            Me.ReportViewer1.LocalReport.LoadReportDefinition(ResxUtility.GetEmbeddedFileStream(folder, file))
+            Using definitionStream = ResxUtility.GetEmbeddedFileStream(folder, file)
+                Me.ReportViewer1.LocalReport.LoadReportDefinition(definitionStream)
+            End Using
         Catch ex As Exception
             ' If the file for the requested language cannot be loaded for any reason, the Italian
             ' definition is used instead; an error there reaches the caller's handler.
-            Me.ReportViewer1.LocalReport.LoadReportDefinition(ResxUtility.GetEmbeddedFileStream(folder, "RelazioneAldeNorAllegato6_PPE_x_task-it.rdlc"))
+            Using fallbackStream = ResxUtility.GetEmbeddedFileStream(folder, "RelazioneAldeNorAllegato6_PPE_x_task-it.rdlc")
+                Me.ReportViewer1.LocalReport.LoadReportDefinition(fallbackStream)
+            End Using
         End Try
 
         Me.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
