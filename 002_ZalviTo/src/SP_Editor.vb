@@ -235,7 +235,7 @@ Public Class SP_Editor
     End Function
 
     ''' <summary>
-    ''' Rejects the entry if the title or the description equals that of any other procedure under
+    ''' Rejects the entry if the title or a non-blank description equals that of any other procedure under
     ''' the same hazard. The row being edited is skipped by its SP_Id, so saving an edit unchanged
     ''' passes. Procedures of other hazards are not checked.
     ''' </summary>
@@ -245,7 +245,7 @@ Public Class SP_Editor
                 ' Option Compare Text makes these comparisons case-insensitive, so "Guard" and
                 ' "GUARD" count as duplicates.
                 If Me.tbxSpTitle.Text = SpRow.SP_Title Then Return False
-                If Me.tbxSpExtDescription.Text = SpRow.SP_ExtDescription Then Return False
+                If Me.tbxSpExtDescription.Text <> "" AndAlso Me.tbxSpExtDescription.Text = SpRow.SP_ExtDescription Then Return False
             End If
         Next
         Return True

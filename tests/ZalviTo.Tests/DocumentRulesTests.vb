@@ -195,6 +195,11 @@ Public Class DocumentRulesTests
         SelectRow(p.dgvElencoSP, 0)
         Run(Sub() Press(p.btnSpRemove), Ok(Of SP_Editor)(Sub(d) Exit Sub), Yes)
         Assert.Empty(hz.GetSafetyProceduresRows())
+        ' Two procedures may both leave the description empty.
+        For Each title In {"Arresto", "Pulizia"}
+            Run(Sub() Press(p.btnSpNew), Ok(Of SP_Editor)(Sub(d) d.tbxSpTitle.Text = title))
+        Next
+        Assert.Equal(2, hz.GetSafetyProceduresRows().Length)
     End Sub
 
     <Fact>
