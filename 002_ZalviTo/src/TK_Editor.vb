@@ -229,7 +229,7 @@ Public Class TK_Editor
 
         ' A new row already has an empty description. An existing row may hold DBNull, which
         ' cannot be assigned to Text.
-        If IsDBNull(Me.CurrentTkRow.TK_Description) Then
+        If Me.CurrentTkRow.IsNull("TK_Description") Then
             Me.tbxTaskDescription.Text = ""
         Else
             Me.tbxTaskDescription.Text = Me.CurrentTkRow.TK_Description
@@ -454,6 +454,9 @@ Public Class TK_Editor
 
         'Effettua controllo di ricerca doppia occorrenza
         For Each _row As [Lib].DocumentModel.TaskRow In Me.TkTable.Rows
+            ' Una Mansione senza descrizione non può coincidere con un testo non vuoto
+            If _row.IsNull("TK_Description") Then Continue For
+
             ' Modalità Modifica è l'unica che permette di passare un valore già presente in tabella ma che
             ' corrisponda a quello della PIL corrente
             If FormMode = OpenFormMode.Modifica Then
