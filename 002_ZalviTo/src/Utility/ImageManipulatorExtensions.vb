@@ -32,7 +32,7 @@ Friend Module ImageManipulatorExtensions
     End Function
 
     <System.Runtime.CompilerServices.Extension()>
-    Public Sub LoadFromBase64(this As Image, base64String As String)
+    Public Sub LoadFromBase64(ByRef this As Image, base64String As String)
         Dim imageBytes As Byte() = Convert.FromBase64String(base64String)
         Dim ms As New MemoryStream(imageBytes, 0, imageBytes.Length)
         ms.Write(imageBytes, 0, imageBytes.Length)
