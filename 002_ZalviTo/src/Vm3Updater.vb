@@ -58,10 +58,10 @@ Public Class Vm3Updater
             Dim tmpFiles() As String = IO.Directory.GetFiles(Doc.TmpImgFolderName)
             For Each file As String In tmpFiles
                 imgFileName = IO.Path.GetFileName(file)
-                ' List.Contains uses ordinary case-sensitive string equality, not Option
-                ' Compare Text. A file is kept only if its name matches a stored name exactly
-                ' in case; every other file in the folder is deleted.
-                If Not goodImageNameList.Contains(imgFileName) Then
+                ' Names are compared ignoring case, as the file system does for the
+                ' existence check above. A file is kept if its name matches a stored name;
+                ' every other file in the folder is deleted.
+                If Not goodImageNameList.Exists(Function(n) String.Equals(n, imgFileName, StringComparison.OrdinalIgnoreCase)) Then
                     IO.File.Delete(file)
                 End If
             Next
