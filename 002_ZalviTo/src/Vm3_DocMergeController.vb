@@ -46,6 +46,7 @@ Public Class Vm3_DocMergeController
     Private TkAdded As Integer = 0  'Dice dopo l'import di TK quante ne sono state aggiunte effettivamente
     Private HzReference As Dictionary(Of Integer, Integer)  'Permette di risalire all'Id di mainDoc partendo dall'Id di impDoc
     Private HzAdded As Integer = 0  'Dice dopo l'import di HZ quanti ne sono stati aggiunti effettivamente
+    Private HzNewIds As HashSet(Of Integer)  'Id di impDoc dei pericoli aggiunti effettivamente
     Private RrsReference As Dictionary(Of Integer, Integer)  'Permette di risalire all'Id di mainDoc partendo dall'Id di impDoc
     Private RrsAdded As Integer = 0  'Dice dopo l'import di RRS quanti ne sono stati aggiunti effettivamente
     Private RrsCkAdded As Integer = 0  'Dice dopo l'import di RRCK quanti ne sono stati aggiunti effettivamente
@@ -433,9 +434,21 @@ Public Class Vm3_DocMergeController
         Return folder & fileName
     End Function
 
+    Private Function FreeImgFileName(folder As String, fileName As String) As String
+        'Restituisce un nome di file immagine non ancora presente nella cartella
+        Dim newName As String = fileName
+        Dim n As Integer = 1
+        Do While System.IO.File.Exists(ImgFilePath(folder, newName))
+            newName = System.IO.Path.GetFileNameWithoutExtension(fileName) & "_" & n & System.IO.Path.GetExtension(fileName)
+            n += 1
+        Loop
+        Return newName
+    End Function
+
     Private Sub ImportHAZARDS()
         'IMPORT DEI DATI---------------------------------------------------------
         HzReference = New Dictionary(Of Integer, Integer)
+        HzNewIds = New HashSet(Of Integer)
         HzAdded = 0
 
         For Each hzImp As ZalviTo.Lib.DocumentModel.HazardsRow In ImpDoc.WorkingDataSet.Hazards
@@ -476,6 +489,7 @@ Public Class Vm3_DocMergeController
                 rowNew.HZ_CheckMode = hzImp.HZ_CheckMode
                 CurDoc.WorkingDataSet.Hazards.AddHazardsRow(rowNew)
                 HzReference.Add(hzImp.HZ_Id, rowNew.HZ_Id)
+                HzNewIds.Add(hzImp.HZ_Id)
                 'Copia dei LINK IMPORTATI
                 Dim linkHpcNew As ZalviTo.Lib.DocumentModel.HPC_HZRow
                 For Each linkHpc As ZalviTo.Lib.DocumentModel.HPC_HZRow In hzImp.GetHPC_HZRows
@@ -536,6 +550,7 @@ Public Class Vm3_DocMergeController
 
         'AGGIUNGE I NUOVI STEP AI PERICOLI 
         For Each sp As ZalviTo.Lib.DocumentModel.SafetyProceduresRow In ImpDoc.WorkingDataSet.SafetyProcedures
+            If Not HzNewIds.Contains(sp.SP_HZ_IdRef) Then Continue For
             newSp = CurDoc.WorkingDataSet.SafetyProcedures.NewSafetyProceduresRow
             newSp.SP_HZ_IdRef = HzReference(sp.SP_HZ_IdRef)
             newSp.SP_Title = sp.SP_Title
@@ -553,7 +568,7 @@ Public Class Vm3_DocMergeController
 
         For Each rr As ZalviTo.Lib.DocumentModel.ResidualRisksRow In ImpDoc.WorkingDataSet.ResidualRisks
             'SE HZ È STATO AGGIUNTO
-            If HzReference.ContainsKey(rr.RR_HZ_IdRef) Then
+            If HzNewIds.Contains(rr.RR_HZ_IdRef) Then
                 newRR = CurDoc.WorkingDataSet.ResidualRisks.NewResidualRisksRow
                 newRR.RR_HZ_IdRef = HzReference(rr.RR_HZ_IdRef)
                 newRR.RR_Description = rr.RR_Description
@@ -620,7 +635,7 @@ Public Class Vm3_DocMergeController
                 newRrs = CurDoc.WorkingDataSet.ReductionRiskSolutions.NewReductionRiskSolutionsRow
                 'Copia dei dati da impDoc a mainDoc
                 newRrs.RRS_Description = rrs.RRS_Description
-                newRrs.RRS_ImageFileName = rrs.RRS_ImageFileName
+                newRrs.RRS_ImageFileName = If(rrs.RRS_ImageFileName = "NO-IMAGE", rrs.RRS_ImageFileName, FreeImgFileName(CurDoc.TmpImgFolderName, rrs.RRS_ImageFileName))
                 If Not rrs.RRS_ImageFileName = "NO-IMAGE" Then System.IO.File.Copy(ImgFilePath(ImpDoc.TmpImgFolderName, rrs.RRS_ImageFileName), ImgFilePath(CurDoc.TmpImgFolderName, newRrs.RRS_ImageFileName))
                 newRrs.RRS_CheckMethod_Ref = rrs.RRS_CheckMethod_Ref
                 newRrs.RRS_CircuitalSolution = rrs.RRS_CircuitalSolution
@@ -737,7 +752,7 @@ Public Class Vm3_DocMergeController
                 newCpm = CurDoc.WorkingDataSet.ComplementaryProtectiveMeasures.NewComplementaryProtectiveMeasuresRow
                 'Copia dei dati da impDoc a mainDoc
                 newCpm.CPM_Description = Cpm.CPM_Description
-                newCpm.CPM_ImageFileName = Cpm.CPM_ImageFileName
+                newCpm.CPM_ImageFileName = If(Cpm.CPM_ImageFileName = "NO-IMAGE", Cpm.CPM_ImageFileName, FreeImgFileName(CurDoc.TmpImgFolderName, Cpm.CPM_ImageFileName))
                 If Not Cpm.CPM_ImageFileName = "NO-IMAGE" Then System.IO.File.Copy(ImgFilePath(ImpDoc.TmpImgFolderName, Cpm.CPM_ImageFileName), ImgFilePath(CurDoc.TmpImgFolderName, newCpm.CPM_ImageFileName))
                 newCpm.CPM_CheckMethod_Ref = Cpm.CPM_CheckMethod_Ref
                 newCpm.CPM_CircuitalSolution = Cpm.CPM_CircuitalSolution

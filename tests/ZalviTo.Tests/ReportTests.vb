@@ -480,6 +480,24 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub MergeCopiesProceduresAndResidualRisksOnlyOfTheHazardsItAdds()
+        Dim other = DocWithHazard()
+        Dim hzs = other.WorkingDataSet.Hazards, added = hzs.NewHazardsRow()
+        For Each c As DataColumn In hzs.Columns.Cast(Of DataColumn).Where(Function(col) Not col.AutoIncrement)
+            added(c) = hzs(0)(c)
+        Next
+        added.HZ_HazardDescription = "Cesoiamento"
+        hzs.AddHazardsRow(added)
+        Dim file = SavedDoc(other)
+        Dim doc = DocWithHazard()
+        Assert.Equal("2 (1) 1 (0) 0 (0)|" & MyDict.INFO, Merge(doc, file, Sub(dlg) dlg.ckbAllRrmAsNew.Checked = False))
+        Assert.Single(doc.WorkingDataSet.SafetyProcedures)
+        Assert.Single(doc.WorkingDataSet.ResidualRisks)
+        doc.FinalizeDocument()
+        Directory.Delete(Path.GetDirectoryName(file), True)
+    End Sub
+
+    <Fact>
     Public Sub MergeIsRefusedWhenTheEstimationMethodsDiffer()
         Dim other As New Vm3_Document()
         Assert.True(other.ComposeNewDocument(New Vm3_DocOptions With {.MatriceDiStima = Vm3_DocOptions.TipoMatriceStima.em_matrix}))
