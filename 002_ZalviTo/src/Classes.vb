@@ -42,6 +42,7 @@ Public Class RecentFilesController
     ''' StringCollection while enumerating it throws. No change event is raised here.
     ''' </summary>
     Public Sub CheckIfAllFilesExists()
+        If My.Settings.RecentlyUsedFiles Is Nothing Then Exit Sub
         Dim MissedFileLst As New List(Of String)
         For Each itm In My.Settings.RecentlyUsedFiles
             If IO.File.Exists(itm) Then Continue For

@@ -91,6 +91,7 @@ Partial Class DC_Editor
         'numDcNumber
         '
         resources.ApplyResources(Me.numDcNumber, "numDcNumber")
+        Me.numDcNumber.Enabled = False
         Me.numDcNumber.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.numDcNumber.Name = "numDcNumber"
         Me.numDcNumber.ReadOnly = True

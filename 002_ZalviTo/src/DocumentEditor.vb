@@ -205,7 +205,7 @@ Public Class DocumentEditor
   ''' </summary>
   Public Sub SalvataggioAutomatico()
     Try
-      CurrentDoc.AutoSave()
+      If Not CurrentDoc.AutoSave() Then Throw New Exception(String.Format(MyDict.GetString("ERROR-AUTOSAVE-FILE"), CurrentDoc.SavedDocShortFileName))
     Catch ex As Exception
       MessageBox.Show(String.Format(MyDict.GetString("ERROR-AUTOSAVE-FILE"), CurrentDoc.SavedDocShortFileName), MyDict.ERROR, MessageBoxButtons.OK, MessageBoxIcon.Error)
       DL.BugsController.ShowNotification(ex)

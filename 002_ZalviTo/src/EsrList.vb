@@ -389,6 +389,7 @@ Public Class EsrList
     End Sub
 
     Private Sub btnRrsLink_Click(sender As Object, e As EventArgs) Handles btnRrsLink.Click
+        If Me.CurrentEsr Is Nothing Then Exit Sub
         Dim esr As Integer
         Dim esrList As New Generic.List(Of Integer)
         Dim oldRSSList As Generic.List(Of [Lib].DocumentModel.RRS_ESRRow)
@@ -511,6 +512,7 @@ Public Class EsrList
     End Sub
 
     Private Sub btnCpmLink_Click(sender As Object, e As EventArgs) Handles btnCpmLink.Click
+        If Me.CurrentEsr Is Nothing Then Exit Sub
         Dim esr As Integer
         Dim esrList As New Generic.List(Of Integer)
         Dim oldCPMList As Generic.List(Of [Lib].DocumentModel.CPM_ESRRow)
@@ -559,6 +561,7 @@ Public Class EsrList
     Private Sub trvEsrList_KeyDown(sender As Object, e As KeyEventArgs) Handles trvEsrList.KeyDown
         ' F2 toggles between forced IRRELEVANT and the computed status. The controls are then
         ' resynchronised without triggering their handlers.
+        If CurrentEsr Is Nothing Then Exit Sub
         If e.KeyCode = Keys.F2 Then
             If rbtIrrelevant.Checked Then
                 StatoRES_ImpostaValore_Calcolato()

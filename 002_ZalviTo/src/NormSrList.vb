@@ -387,6 +387,7 @@ Public Class NormSrList
     End Sub
 
     Private Sub btnRrsLink_Click(sender As Object, e As EventArgs) Handles btnRrsLink.Click
+        If _currentSr Is Nothing Then Exit Sub
         ' Takes every grid row, not the selection. The grid is filtered to the current
         ' requirement, so this is its current set of links.
         Dim selectedRrs As New List(Of Integer)
@@ -487,6 +488,7 @@ Public Class NormSrList
     End Sub
 
     Private Sub btnCpmLink_Click(sender As Object, e As EventArgs) Handles btnCpmLink.Click
+        If _currentSr Is Nothing Then Exit Sub
         ' Takes every grid row, which after filtering is the current requirement's set of links.
         Dim selectedCpm As New List(Of Integer)
         Dim id As Integer

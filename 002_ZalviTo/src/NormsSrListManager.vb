@@ -26,13 +26,13 @@ Public Class NormsSrListManager
         CurrentDoc = doc
         _hsNormsCtrl = doc.HsNormsController
 
-        ' The link dictionaries are cleared before the tabs are rebuilt, because Add throws on a
-        ' key that is already present. When there are no standards, the tabs are only hidden.
+        ' The link dictionaries and tabs are cleared before the tabs are rebuilt, because Add throws
+        ' on a key that is already present. When there are no standards, the tab control is hidden.
+        _TabPgSrlLinks.Clear()
+        _NormsTabPgLinks.Clear()
+        tabHsNorms.TabPages.Clear()
         If _hsNormsCtrl.CountHsNorms > 0 Then
             tabHsNorms.Visible = True
-            _TabPgSrlLinks.Clear()
-            _NormsTabPgLinks.Clear()
-            tabHsNorms.TabPages.Clear()
             For Each hsn As HsNorm In _hsNormsCtrl.GetHsNormList
                 CreanteNewTabPage(hsn)
             Next

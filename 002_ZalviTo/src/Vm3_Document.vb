@@ -455,12 +455,13 @@ Public Class Vm3_Document
 
     Public Sub Save()
         If IsNew Then Throw New Exception(MyDict.GetString("ERROR-SAVING-FILE"))
-        _SaveAs(_SavedDocFullFileName)
+        If Not _SaveAs(_SavedDocFullFileName) Then Throw New Exception(String.Format(MyDict.GetString("ERROR-SAVING-FILE"), _SavedDocFullFileName))
     End Sub
 
     Public Sub SaveAs(fileName As String)
+        ' On a failed write the document keeps its file, lock and working copy.
+        If Not _SaveAs(fileName) Then Throw New Exception(String.Format(MyDict.GetString("ERROR-SAVING-FILE"), fileName))
         UnlockFile()
-        _SaveAs(fileName)
         RemoveTemporaryCopy()
         SetFilesAndFoldersNames(fileName)
         ExtractTemporaryCopy()

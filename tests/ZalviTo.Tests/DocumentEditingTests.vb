@@ -239,6 +239,7 @@ Public Class DocumentEditingTests
         Dim info = Shown(New DocumentInfo, Sub(c) c.Setup(doc))
         Dim count = dm.DocumentChapters.Count
         Run(Sub() info.btnDcNew.PerformClick(), Ok(Of DC_Editor)(Sub(d)
+                                                                    Assert.False(d.numDcNumber.Enabled)
                                                                     d.tbxDcHeader.Text = "Manutenzione"
                                                                     d.tbxDcContent.Text = "Interventi periodici"
                                                                 End Sub))

@@ -130,6 +130,11 @@ Public Class DocumentLifeCycleTests
         Assert.Equal(DialogResult.OK, editor.Salva())
         Assert.False(editor.HasBeenModified())
 
+        Dim failed As DialogResult
+        Answering(Sub() failed = editor.SalvaConNome(Path.Combine(dir, "missing", "Copy.vm3")), AddressOf Note)
+        Assert.Equal({DialogResult.Abort.ToString(), MyDict.ERROR}, {failed.ToString(), seen(0)})
+        Assert.True(File.Exists(Path.Combine(dir, ".~lock.Machine.vm3#")))
+        seen.Clear()
         Assert.Equal(DialogResult.OK, editor.SalvaConNome(Path.Combine(dir, "Copy.vm3")))
         Assert.True(File.Exists(Path.Combine(dir, ".~lock.Copy.vm3#")))
         Assert.Equal("Press", Open(vm3).currentDocInfo.tbxTitle.Text)

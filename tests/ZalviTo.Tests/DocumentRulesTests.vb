@@ -254,6 +254,13 @@ Public Class DocumentRulesTests
 
     <Fact>
     Public Sub RequirementSolutionNewEditLinkAndRemove()
+        ' Before a requirement is chosen, the link buttons and F2 do nothing.
+        Dim unchosen = window.Shown(New EsrList, Sub(c) c.Setup(doc))
+        Run(Sub()
+                unchosen.btnRrsLink.PerformClick()
+                unchosen.btnCpmLink.PerformClick()
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(unchosen.trvEsrList, {New KeyEventArgs(Keys.F2)})
+            End Sub)
         Dim es = Requirements(8)
         Run(Sub() es.btnRRSNew.PerformClick(), NewSolution("Sedile regolabile"))
         Dim rrs = dm.ReductionRiskSolutions.Single()

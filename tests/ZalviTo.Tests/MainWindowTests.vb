@@ -85,6 +85,7 @@ Public Class MainWindowTests
         settings.RecentlyUsedFiles = Nothing
         Dim changes As Integer = 0
         Dim recentFiles = RecentFilesController.Instance()
+        recentFiles.CheckIfAllFilesExists()
         Dim counter As RecentFilesController.ReceltyUsedFileList_ModifiedEventHandler = Sub() changes += 1
         AddHandler recentFiles.ReceltyUsedFileList_Modified, counter
         Dim files = Enumerable.Range(1, 12).Select(Function(i) Path.Combine(Path.GetTempPath(), $"doc{i}.vm3")).ToList()

@@ -236,6 +236,9 @@ Public Class StandardsTests
         Assert.Equal(0, tabs.tabHsNorms.TabCount)
         Assert.Equal({0, 0, 0, 0}, {dm.HS_Norms.Count, dm.HS_CheckTypes.Count, dm.SR_List.Count, dm.SR_Status.Count})
         Assert.Equal(MyDict.GetString("0_NormsIncluded"), tabs.txtCurrentStatus.Text)
+        Answering(Sub() tabs.tsbHsNormLoad.PerformClick(), Answer(file))
+        tabs.Setup(NewDocument())
+        Assert.Equal(0, tabs.tabHsNorms.TabCount)
     End Sub
 
     <Fact>
@@ -283,11 +286,16 @@ Public Class StandardsTests
         ed.Show()
         ed.DocumentTabControl.SelectedTab = ed.TabPage3
         Dim list = Page(ed)
-        list.trvEsrList.SelectedNode = list.trvEsrList.Nodes(0).Nodes(0)
         Dim tick = Sub(f As Form)
                        All(f).OfType(Of DataGridView).Single().Rows(0).Cells(0).Value = True
                        All(f).OfType(Of Button).Single(Function(b) b.Name = "OK_Button").PerformClick()
                    End Sub
+        Answering(Sub()
+                      list.btnRrsLink.PerformClick()
+                      list.btnCpmLink.PerformClick()
+                  End Sub, tick)
+        Assert.Equal({0, 0}, {dm.RRS_SR.Count, dm.CPM_SR.Count})
+        list.trvEsrList.SelectedNode = list.trvEsrList.Nodes(0).Nodes(0)
         Answering(Sub() list.btnRrsLink.PerformClick(), tick)
         Assert.Equal({1, 1}, {dm.RRS_SR.Count, list.dgvElencoRRS.Rows.Count})
         Assert.Equal(HsNormSrStatus.SrStatusValue.COMPLIED, Status(ed, "EN_999_2020_2"))
